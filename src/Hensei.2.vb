@@ -201,6 +201,62 @@ Partial Public Class Hensei
     End Sub
 
     ''' <summary>
+    ''' Puts one character's skills in, the adding twin of SkillCheck2: each of the three names in
+    ''' Skill raises its own counter and repaints its label with the same colours.
+    ''' </summary>
+    Private Sub SkillCheck()
+        For L As Integer = 0 To 2
+            Select Case Skill(L)
+                Case "乾坤一掷" : SkillAdd(PTData(PTNO).PTSKKen, SSK1, Skill(L))
+                Case "连击" : SkillAdd(PTData(PTNO).PTSKRen, SSK2, Skill(L))
+                Case "铁壁" : SkillAdd(PTData(PTNO).PTSKTep, SSK3, Skill(L))
+                Case "一闪" : SkillAdd(PTData(PTNO).PTSKIssen, SSK4, Skill(L))
+                Case "隐身" : SkillAdd(PTData(PTNO).PTSKSino, SSK5, Skill(L))
+                Case "千里眼" : SkillAdd(PTData(PTNO).PTSKSen, SSK6, Skill(L))
+                Case "开锭" : SkillAdd(PTData(PTNO).PTSKKaijyo, SSK7, Skill(L))
+                Case "魔力觉醒" : SkillAdd(PTData(PTNO).PTSKMaka, SSK8, Skill(L))
+                Case "精致咏唱" : SkillAdd(PTData(PTNO).PTSKSeiti, SSK9, Skill(L))
+                Case "魔术障壁" : SkillAdd(PTData(PTNO).PTSKMasyo, SSK10, Skill(L))
+                Case "勇者的本能" : SkillAdd(PTData(PTNO).PTSKYuuhon, SSK11, Skill(L))
+                Case "医療知識" : SkillAdd(PTData(PTNO).PTSKIryo, SSK12, Skill(L))
+            End Select
+        Next
+    End Sub
+
+    Private Sub SkillAdd(ByRef Count As Integer, ByVal SSK As Label, ByVal Name As String)
+        Count += 1
+        SSK.Text = Name
+        If Count = 1 Then
+            SSK.ForeColor = Color.White
+        ElseIf Count = 2 Then
+            SSK.ForeColor = Color.Lime
+        ElseIf Count = 3 Then
+            SSK.ForeColor = Color.Yellow
+        Else
+            SSK.ForeColor = Color.HotPink
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Sets SG, the divisor of every bar width, from the checked scale.
+    ''' </summary>
+    Private Sub SGCheck()
+        If SG10.Checked = True Then
+            SG = 10
+        ElseIf SG100.Checked = True Then
+            SG = 100
+        ElseIf SG1000.Checked = True Then
+            SG = 1000
+        ElseIf SG10000.Checked = True Then
+            SG = 10000
+        ElseIf SG100000.Checked = True Then
+            SG = 100000
+        ElseIf SG1000000.Checked = True Then
+            SG = 1000000
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Every control listed here must be a Label, since sender is cast with DirectCast. Empty
     ''' labels get no highlight and no sound.
     ''' </summary>
@@ -299,6 +355,70 @@ Partial Public Class Hensei
             Sorter = New FileSorter(Clist)
         End If
         ' When nothing is selected in the list, every slot highlight is cleared back to black.
+        If Clist.SelectedItems.Count = 0 Then
+            Z1.BackColor = Color.Black
+            Z2.BackColor = Color.Black
+            T1.BackColor = Color.Black
+            T2.BackColor = Color.Black
+            K1.BackColor = Color.Black
+            K2.BackColor = Color.Black
+        End If
+    End Sub
+
+    Private Sub Z1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Z1.Click, Z2.Click
+        SGCheck()
+        Dim i As Integer = 1
+        Dim found As Boolean = False
+        Dim skip As Boolean = False
+        Btn = DirectCast(sender, Label)
+        If Btn.Text = "" AndAlso Clist.SelectedItems.Count <> 0 Then
+            My.Computer.Audio.Play(FolderName & "cursor33.wav")
+            Btn.Text = Clist.SelectedItems(0).SubItems(0).Text
+            Do
+                If CData(i).Name = Clist.SelectedItems(0).SubItems(0).Text Then
+                    found = True
+                Else
+                    i = i + 1
+                End If
+            Loop Until found = True
+            ' Z slots add half of Kin plus Syun and a quarter of Syuu plus Syun, and leave Ma alone.
+            KinBar.Text = Val(KinBar.Text) + Int((CData(i).Kin + CData(i).Syun) / 2)
+            TanBar.Text = Val(TanBar.Text) + Int((CData(i).Syuu + CData(i).Syun) / 4)
+            KinBar.Width = KinBar.Width + Int((CData(i).Kin + CData(i).Syun) / 2 / SG)
+            If KinBar.Width > 380 Then KinBar.Width = 380
+            TanBar.Width = TanBar.Width + Int((CData(i).Syuu + CData(i).Syun) / 4 / SG)
+            If TanBar.Width > 380 Then TanBar.Width = 380
+
+            Skill(0) = CData(i).SK1
+            Skill(1) = CData(i).SK2
+            Skill(2) = CData(i).SK3
+            SkillCheck()
+
+            Clist.Items.RemoveAt(Clist.SelectedItems(0).Index)
+        ElseIf Btn.Text <> "" Then
+            My.Computer.Audio.Play(FolderName & "cursor33.wav")
+            Do
+                If CData(i).Name = Btn.Text Then
+                    found = True
+                Else
+                    i = i + 1
+                End If
+            Loop Until found = True
+
+            Skill(0) = CData(i).SK1
+            Skill(1) = CData(i).SK2
+            Skill(2) = CData(i).SK3
+            SkillCheck2()
+
+            KinBar.Text = Val(KinBar.Text) - Int((CData(i).Kin + CData(i).Syun) / 2)
+            TanBar.Text = Val(TanBar.Text) - Int((CData(i).Syuu + CData(i).Syun) / 4)
+            SG10_CheckedChanged(Nothing, Nothing)
+            If SaiC.Checked = True AndAlso CData(i).Sainou = 0 Then skip = True
+            Sorter.Dispose()
+            If skip = False Then PH.ParaH(Clist, i, 0)
+            Btn.Text = ""
+            Sorter = New FileSorter(Clist)
+        End If
         If Clist.SelectedItems.Count = 0 Then
             Z1.BackColor = Color.Black
             Z2.BackColor = Color.Black

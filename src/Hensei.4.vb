@@ -14,6 +14,7 @@ Partial Public Class Hensei
 
         Dim i As Integer
         Dim JFlag As Boolean
+        PTData(PTNO).PTSei = 0
 
         ' Each slot stores the first CData index whose Name matches the label. The loop ends only
         ' on a match, so every non-empty slot name must exist in CData.
@@ -28,8 +29,8 @@ Partial Public Class Hensei
                 End If
             Loop Until JFlag = True
             PTData(PTNO).Zenei1 = i
-            ' PTSei is added to, not assigned, so the party total is the sum of Sei over the
-            ' filled slots on top of whatever PTSei already held.
+            ' PTSei starts from 0 above, so the party total is the sum of Sei over the filled
+            ' slots, however often the party is confirmed.
             PTData(PTNO).PTSei += CData(i).Sei
         Else
             ' An empty slot stores index 0 rather than a marker value.
@@ -147,6 +148,65 @@ Partial Public Class Hensei
         Return i
     End Function
 
+    ''' <summary>
+    ''' On show, the slots' members are taken out and PTNO's skill counters start from zero; the
+    ''' list is rebuilt, and the members still in it (not sent out meanwhile) are put back as 呼出
+    ''' puts them, so the counters, bars and list match the slots shown.
+    ''' </summary>
+    Private Sub Hensei_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+        Dim Slots() As Label = {Z1, Z2, T1, T2, K1, K2}
+        Dim Names() As String = {Z1.Text, Z2.Text, T1.Text, T2.Text, K1.Text, K2.Text}
+        MidiTimer.Enabled = Visible
+        If Visible Then
+            Sorter = New FileSorter(Clist)
+            Kaisan_Click(Nothing, Nothing)
+            PTData(PTNO).PTSKKen = 0
+            PTData(PTNO).PTSKRen = 0
+            PTData(PTNO).PTSKTep = 0
+            PTData(PTNO).PTSKIssen = 0
+            PTData(PTNO).PTSKSino = 0
+            PTData(PTNO).PTSKSen = 0
+            PTData(PTNO).PTSKKaijyo = 0
+            PTData(PTNO).PTSKMaka = 0
+            PTData(PTNO).PTSKSeiti = 0
+            PTData(PTNO).PTSKMasyo = 0
+            PTData(PTNO).PTSKYuuhon = 0
+            PTData(PTNO).PTSKIryo = 0
+            For Each Ctrl As Control In Controls
+                If Ctrl.Name Like "SSK*" Then Ctrl.Text = ""
+            Next
+            SaiC_CheckedChanged(Nothing, Nothing)
+            For i As Integer = 0 To 5
+                For Each Item As ListViewItem In Clist.Items
+                    If Names(i) <> "" AndAlso Item.Text = Names(i) Then
+                        Item.Selected = True
+                        InvokeOnClick(Slots(i), EventArgs.Empty)
+                        Exit For
+                    End If
+                Next
+            Next
+        Else
+            Sorter.Dispose()
+        End If
+    End Sub
+
+    Private Sub Clist_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles Clist.ColumnClick
+        Clist.BeginUpdate()
+        Sorter.Execute(e.Column, 1, 12)
+        Clist.EndUpdate()
+    End Sub
+
+    ''' <summary>
+    ''' A selected row marks the empty slots grey as the places it can go.
+    ''' </summary>
+    Private Sub Clist_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Clist.SelectedIndexChanged
+        If Clist.SelectedItems.Count = 0 Then Exit Sub
+        My.Computer.Audio.Play(FolderName & "cursor33.wav")
+        For Each Slot As Label In New Label() {Z1, Z2, T1, T2, K1, K2}
+            If Slot.Text = "" Then Slot.BackColor = Color.Gray
+        Next
+    End Sub
+
     Private Sub Henkaku_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Henkaku.MouseLeave
         Henkaku.BackColor = Color.Black
     End Sub
@@ -155,7 +215,7 @@ Partial Public Class Hensei
         modoru.BackColor = Color.Black
     End Sub
 
-    Private Sub MidiTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MidiTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MidiTimer.Tick
         Dim rt As Double
 
         mciSendString("status MySound position", Buffer, Len(Buffer), 0)
@@ -188,7 +248,7 @@ Partial Public Class Hensei
         Title.Close()
     End Sub
 
-    Private Sub SaiC_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SaiC_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaiC.CheckedChanged
         Dim Cnt As Integer
         Dim i As Integer
         Dim c As Boolean
@@ -255,7 +315,7 @@ Partial Public Class Hensei
         Sorter = New FileSorter(Clist)
     End Sub
 
-    Private Sub HSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HSave.Click
         Dim HB As NameGet
         Dim sPTbox As StreamWriter
 
@@ -293,7 +353,7 @@ Partial Public Class Hensei
         End If
     End Sub
 
-    Private Sub HTouroku_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub HTouroku_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles HTouroku.KeyPress
         ' Only the digits 0 to 9 reach the combo box. Every other key, Backspace included, is
         ' swallowed.
         If IsNumeric(e.KeyChar) AndAlso Val(e.KeyChar) <= 9 Then
@@ -302,7 +362,7 @@ Partial Public Class Hensei
         End If
     End Sub
 
-    Private Sub HLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HLoad.Click
         Dim No As List(Of Integer)
         Dim N As List(Of String)
         Dim SPT As StreamReader

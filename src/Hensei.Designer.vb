@@ -794,7 +794,7 @@ Partial Class Hensei
         Me.Text = "探索部队编成"
         Me.ResumeLayout(False)
         Me.PerformLayout()
-        ldr.a.load_resources(Me)
+        ldr.ResourceLoader.load_resources(Me)
 
     End Sub
 End Class

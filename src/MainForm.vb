@@ -788,7 +788,7 @@ Partial Public Class MainForm
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
-        Call ldr.Loader.load_resources(Me)
+        Call ldr.ResourceLoader.load_resources(Me)
     End Sub
 
 #End Region

@@ -427,7 +427,7 @@ Public Class Sinyusya
         'モードを取得
         mciSendString("status MySound mode", mode, Len(mode), 0)
         'NULL文字を除去
-        bgmMode = Replace$(mode, Chr$(0), "", 1, -1)
+        bgmMode = Replace$(mode, Chr(0), "", 1, -1)
         'クローズコマンド
         mciSendString("close MySound", "", 0, 0)
 

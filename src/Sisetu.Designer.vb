@@ -857,7 +857,7 @@ Partial Class Sisetu
         Me.Text = "学校施设扩张"
         Me.ResumeLayout(False)
         Me.PerformLayout()
-        ldr.a.load_resources(Me)
+        ldr.ResourceLoader.load_resources(Me)
 
     End Sub
     Friend WithEvents Label21 As System.Windows.Forms.Label

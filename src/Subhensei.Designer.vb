@@ -337,7 +337,7 @@ Partial Class Subhensei
         Me.Text = "补助部队编成"
         Me.ResumeLayout(False)
         Me.PerformLayout()
-        ldr.Loader.load_resources(Me)
+        ldr.ResourceLoader.load_resources(Me)
 
     End Sub
     Friend WithEvents Label21 As System.Windows.Forms.Label

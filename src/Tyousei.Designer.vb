@@ -456,7 +456,7 @@ Partial Class Tyousei
         Me.Name = "Tyousei"
         Me.Text = "他国要请一览"
         Me.ResumeLayout(False)
-        ldr.a.load_resources(Me)
+        ldr.ResourceLoader.load_resources(Me)
 
     End Sub
     Friend WithEvents Label24 As System.Windows.Forms.Label

@@ -289,24 +289,24 @@ Partial Public Class danjyon
     Private Sub Kakunin_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Kakunin.MouseLeave
         Kakunin.BackColor = Color.Black
     End Sub
-    Private Sub Speed3000_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Speed3000_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Speed3000.CheckedChanged
         ' CheckedChanged also fires when a button is unchecked. Testing Checked lets only the
         ' newly selected speed set the interval.
         If Speed3000.Checked = True Then
             Timer.Interval = 2000
         End If
     End Sub
-    Private Sub Speed1000_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Speed1000_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Speed1000.CheckedChanged
         If Speed1000.Checked = True Then
             Timer.Interval = 1000
         End If
     End Sub
-    Private Sub Speed300_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Speed300_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Speed300.CheckedChanged
         If Speed300.Checked = True Then
             Timer.Interval = 300
         End If
     End Sub
-    Private Sub Speed1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Speed1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Speed1.CheckedChanged
         If Speed1.Checked = True Then
             Timer.Interval = 1
         End If

@@ -380,6 +380,67 @@ Partial Public Class danjyon
         Ibento.TanMahyou.Text = Val(Ibento.TanMahyou.Text) + PTData(X).GetMahyou
         Ibento.Syunyu.Text = Val(Ibento.Syunyu.Text) + PTData(X).GetSikin
     End Sub
+
+    ''' <summary>
+    ''' Party R withdraws and comes home: its members stand by again, a support squad that went
+    ''' with it is released, a recovery it carried out is settled, and its takings go to the
+    ''' month-end report. Its log stays until 核实 blanks it.
+    ''' </summary>
+    Private Sub Tettai(ByVal R As Integer)
+        Dim n As Integer
+        Kitaku(R)
+        If SPTData(1).Act <> "" AndAlso PTData(R).YuuH = True Then
+            YuugekiStatus.Text = "待机中"
+            YuugekiStatus.ForeColor = Color.White
+            SPTData(1).Act = "待机中"
+        End If
+        If SPTData(0).Act <> "" AndAlso PTData(R).KyuuH = True Then
+            KyugoStatus.Text = "待机中"
+            KyugoStatus.ForeColor = Color.White
+            SPTData(0).Act = "待机中"
+        End If
+        ' A recovery brings home the wiped-out party found on this floor (goal 3), or answers the
+        ' request of the nation that asked for this floor (goal 4).
+        If PTData(R).ZKaisyu = True Then
+            For n = 0 To 4
+                If PTData(R).Mokuhyo = 3 AndAlso n <> R AndAlso PTData(n).Act = "全灭中" AndAlso PTData(n).Kaiso = PTData(R).Kaiso Then
+                    Kitaku(n)
+                    PTData(n).Kaiso = 0
+                    TMainasu(n)
+                    Clear(n)
+                    Ibento.KinKyuH.Visible = True
+                    Ibento.help.Text &= "部队" & Val(R + 1) & "救助了全灭的部队" & Val(n + 1) & "。" & vbCrLf
+                    Exit For
+                ElseIf PTData(R).Mokuhyo = 4 AndAlso KinKyuT(n, 0) = PTData(R).Kaiso Then
+                    KinKyuT(n, 0) = 0
+                    Ibento.KinKyuH.Visible = True
+                    Ibento.help.Text &= "部队" & Val(R + 1) & "救助了" & Choose(n + 1, "人间国", "妖精国", "龙人国", "神龙国", "魔人国") & "的全灭部队。" & vbCrLf
+                    Exit For
+                End If
+            Next
+        End If
+        PTData(R).Kaiso = 0
+        TMainasu(R)
+        Clear(R)
+    End Sub
+
+    ''' <summary>
+    ''' The members of party X (slot 0 is empty) stand by again.
+    ''' </summary>
+    Private Sub Kitaku(ByVal X As Integer)
+        For Each M As Integer In New Integer() {PTData(X).Zenei1, PTData(X).Zenei2, PTData(X).Tyuei1, PTData(X).Tyuei2, PTData(X).Kouei1, PTData(X).Kouei2}
+            If M <> 0 Then CData(M).States = "待机中"
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Resets what is left of party X from its expedition, once it is home, so that it is no
+    ''' longer seen as out or wiped out and its next formation starts from zero.
+    ''' </summary>
+    Private Sub Clear(ByVal X As Integer)
+        PTData(X) = New PTPara With {.Act = ""}
+        BTurn(X) = 0
+    End Sub
 #End Region
 
 End Class
