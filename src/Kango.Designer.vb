@@ -217,6 +217,7 @@ Partial Class Kango
         Me.Kuniitiran.Font = New System.Drawing.Font("MS UI Gothic", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Kuniitiran.FormattingEnabled = True
         Me.Kuniitiran.ItemHeight = 21
+        Me.Kuniitiran.Items.AddRange(New Object() {"人間国", "妖精国", "竜人国", "神龙国", "魔人国"})
         Me.Kuniitiran.Location = New System.Drawing.Point(463, 93)
         Me.Kuniitiran.Name = "Kuniitiran"
         Me.Kuniitiran.Size = New System.Drawing.Size(131, 88)

@@ -143,7 +143,7 @@ Partial Public Class Kanyu
                 ' The skill pool is chosen by whichever of nh(2), nh(4) and nh(5) is largest. On a
                 ' tie, the earlier branch wins.
                 If nh(2) >= nh(4) AndAlso nh(2) >= nh(5) Then
-                    Select Case Kserch.Next(1, 3)
+                    Select Case Kserch.Next(1, 4)
                         Case 1
                             nh(9) = "乾坤一掷"
                         Case 2
@@ -151,7 +151,7 @@ Partial Public Class Kanyu
                         Case 3
                             nh(9) = "铁壁"
                     End Select
-                    Select Case Kserch.Next(1, 3)
+                    Select Case Kserch.Next(1, 4)
                         Case 1
                             nh(10) = "乾坤一掷"
                         Case 2
@@ -165,7 +165,7 @@ Partial Public Class Kanyu
                         nh(10) = ""
                     End If
                 ElseIf nh(4) >= nh(2) AndAlso nh(4) >= nh(5) Then
-                    Select Case Kserch.Next(1, 3)
+                    Select Case Kserch.Next(1, 4)
                         Case 1
                             nh(9) = "隐身"
                         Case 2
@@ -173,7 +173,7 @@ Partial Public Class Kanyu
                         Case 3
                             nh(9) = "开锭"
                     End Select
-                    Select Case Kserch.Next(1, 3)
+                    Select Case Kserch.Next(1, 4)
                         Case 1
                             nh(10) = "隐身"
                         Case 2
@@ -185,7 +185,7 @@ Partial Public Class Kanyu
                         nh(10) = ""
                     End If
                 Else
-                    Select Case Kserch.Next(1, 3)
+                    Select Case Kserch.Next(1, 4)
                         Case 1
                             nh(9) = "魔力觉醒"
                         Case 2
@@ -193,7 +193,7 @@ Partial Public Class Kanyu
                         Case 3
                             nh(9) = "魔术障壁"
                     End Select
-                    Select Case Kserch.Next(1, 3)
+                    Select Case Kserch.Next(1, 4)
                         Case 1
                             nh(10) = "魔力觉醒"
                         Case 2

@@ -68,6 +68,159 @@ Partial Public Class MainForm
     End Sub
 #End Region
 
+#Region "サブメニュー"
+    ''' <summary>
+    ''' The five submenu entries. What an entry does is decided by its caption, which the hovered
+    ''' main label set; an empty caption does nothing. A screen opens where this form stands.
+    ''' </summary>
+    Private Sub SubMenu1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SubMenu1.Click, SubMenu2.Click, SubMenu3.Click, SubMenu4.Click, SubMenu5.Click
+        Dim F As Form = Nothing
+        Dim i As Integer
+        Btn = sender
+        Select Case Btn.Text
+            Case "探索部队编成"
+                ' The first party that is not out is the one formed.
+                For i = 0 To 4
+                    If PTData(i).Kaiso = 0 Then Exit For
+                Next
+                If i > 4 Then
+                    MsgBox("五个部队都在探索中，没有可以编成的部队", , "部队编成")
+                Else
+                    PTNO = i
+                    F = Hensei
+                End If
+            Case "补助部队编成"
+                F = Subhensei
+            Case "紧急救助要请"
+                For i = 0 To 4
+                    If PTData(i).Act = "全灭中" Then KinKyu = True
+                Next
+                If KinKyu Then
+                    MsgBox("向他国发出了紧急救助要请。" & vbCrLf & "月末他国会去救助全灭的部队", , "紧急救助要请")
+                Else
+                    MsgBox("没有全灭的部队", , "紧急救助要请")
+                End If
+            Case "紧急看护要请"
+                For i = 1 To SyukuLV * 20
+                    If CData(i).Name <> "" AndAlso CData(i).States2 <> "健康" Then KinKan = True
+                Next
+                If KinKan Then
+                    MsgBox("向他国发出了紧急看护要请。" & vbCrLf & "他国会派遣紧急看护员", , "紧急看护要请")
+                Else
+                    MsgBox("没有需要紧急看护的勇者", , "紧急看护要请")
+                End If
+            Case "紧急看护派遣"
+                F = Kango
+            Case "新勇者探索"
+                F = Sinyusya
+            Case "留学要请"
+                F = Ryugaku
+            Case "教师任免"
+                F = Kyosi
+            Case "战力外通告"
+                F = Intai
+            Case "学校行事设置"
+                F = Gyouji
+            Case "施设扩张"
+                F = Sisetu
+            Case "学校评価详细"
+                F = GakuhyoS
+            Case "援助金检讨"
+                F = Enjyo
+            Case "他国要请一览"
+                F = Tyousei
+            Case "勇者情报一览"
+                F = Comeran
+            Case "勇者记录阅览"
+                F = Kiroku
+            Case "探索状态核实"
+                ' The dungeon screen in its 返回 mode: the parties out are shown and take
+                ' withdrawal orders, nothing moves.
+                danjyon.SSikin.Text = 0
+                danjyon.Sbuhyou.Text = 0
+                danjyon.SMahyou.Text = 0
+                For i = 0 To 4
+                    If PTData(i).Kaiso = 0 Then
+                        Select Case i
+                            Case 0
+                                danjyon.Bu1Panel.Visible = False
+                            Case 1
+                                danjyon.Bu2Panel.Visible = False
+                            Case 2
+                                danjyon.Bu3Panel.Visible = False
+                            Case 3
+                                danjyon.Bu4Panel.Visible = False
+                            Case Else
+                                danjyon.Bu5Panel.Visible = False
+                        End Select
+                    Else
+                        DSettei(i, 1)
+                    End If
+                Next
+                danjyon.Kakunin.Text = "返回"
+                danjyon.helpT.Visible = True
+                danjyon.MidiSC.Enabled = False
+                F = danjyon
+        End Select
+        If F IsNot Nothing Then
+            My.Computer.Audio.Play(FolderName & "cursor33.wav")
+            F.Show()
+            F.Location = Me.Location
+            Me.Hide()
+        End If
+    End Sub
+
+    Private Sub SubMenu1_MouseEnter(ByVal sender As Object, ByVal e As EventArgs) Handles SubMenu1.MouseEnter, SubMenu2.MouseEnter, SubMenu3.MouseEnter, SubMenu4.MouseEnter, SubMenu5.MouseEnter, Sinkou.MouseEnter
+        Btn = sender
+        If Btn.Text = "" Then Exit Sub
+        Btn.BackColor = Color.Gray
+        My.Computer.Audio.Play(FolderName & "push55.wav")
+        Select Case Btn.Text
+            Case "日程进行"
+                help.Text = "日程进行一个月。" & vbCrLf & "出击中的部队在迷宫里探索，月末会有报告"
+            Case "探索部队编成"
+                help.Text = "编成探索迷宫的部队，设定作战后出击。" & vbCrLf & "最多可以有五个部队同时出击"
+            Case "补助部队编成"
+                help.Text = "编成救护部队和游击部队。" & vbCrLf & "补助部队会支援在迷宫里陷入困境的探索部队"
+            Case "紧急救助要请"
+                help.Text = "向他国请求救助全灭的部队。" & vbCrLf & "月末如果他国救助成功需要支付报酬"
+            Case "紧急看护要请"
+                help.Text = "向他国请求派遣紧急看护员，照顾受伤的勇者。" & vbCrLf & "没有受伤的勇者时会自动解除"
+            Case "紧急看护派遣"
+                help.Text = "把有医療知識的勇者作为紧急看护员派遣到他国。" & vbCrLf & "每月可以得到派遣费"
+            Case "新勇者探索"
+                help.Text = "寻找新的勇者入学。" & vbCrLf & "可以指定寻找的种族"
+            Case "留学要请"
+                help.Text = "让学生到他国的勇者学校留学。" & vbCrLf & "留学中的学生在他国学校成长，需要支付留学费"
+            Case "教师任免"
+                help.Text = "任命或解任学校的教师。" & vbCrLf & "教师会影响学生的成长"
+            Case "战力外通告"
+                help.Text = "让勇者退役，离开学校。"
+            Case "学校行事设置"
+                help.Text = "设定学校每月的行事。"
+            Case "施设扩张"
+                help.Text = "扩张学校的施设。" & vbCrLf & "施设等级越高维持费越多"
+            Case "学校评価详细"
+                help.Text = "查看学校评価的详细。"
+            Case "援助金检讨"
+                help.Text = "与各国商讨援助金。"
+            Case "他国要请一览"
+                help.Text = "查看他国发来的要请一览。"
+            Case "探索状态核实"
+                help.Text = "查看迷宫中各部队的状态。" & vbCrLf & "可以命令部队撤退"
+            Case "勇者情报一览"
+                help.Text = "查看所有勇者的情报。"
+            Case "勇者记录阅览"
+                help.Text = "阅览勇者们的记录。"
+        End Select
+    End Sub
+
+    Private Sub SubMenu1_MouseLeave(ByVal sender As Object, ByVal e As EventArgs) Handles SubMenu1.MouseLeave, SubMenu2.MouseLeave, SubMenu3.MouseLeave, SubMenu4.MouseLeave, SubMenu5.MouseLeave, Sinkou.MouseLeave
+        Btn = sender
+        Btn.BackColor = Color.Black
+    End Sub
+#End Region
+
 #Region "ã‚»ãƒ¼ãƒ–"
     Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim sdata As String
@@ -351,8 +504,8 @@ Partial Public Class MainForm
             My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\data\dat1.txt", danjyon.Bu1helpS.Text, False)
             My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\data\dat2.txt", danjyon.Bu2helpS.Text, False)
             My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\data\dat3.txt", danjyon.Bu3helpS.Text, False)
-            My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\data\dat4.txt", danjyon.Bu1helpS.Text, False)
-            My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\data\dat5.txt", danjyon.Bu1helpS.Text, False)
+            My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\data\dat4.txt", danjyon.Bu4helpS.Text, False)
+            My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\data\dat5.txt", danjyon.Bu5helpS.Text, False)
 
 
             ' Answering No stops the music and closes the game. Yes keeps playing with the save

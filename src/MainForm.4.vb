@@ -420,8 +420,8 @@ Partial Public Class MainForm
         My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\data\" & "autodat1.txt", danjyon.Bu1helpS.Text, False)
         My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\data\" & "autodat2.txt", danjyon.Bu2helpS.Text, False)
         My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\data\" & "autodat3.txt", danjyon.Bu3helpS.Text, False)
-        My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\data\" & "autodat4.txt", danjyon.Bu1helpS.Text, False)
-        My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\data\" & "autodat5.txt", danjyon.Bu1helpS.Text, False)
+        My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\data\" & "autodat4.txt", danjyon.Bu4helpS.Text, False)
+        My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\data\" & "autodat5.txt", danjyon.Bu5helpS.Text, False)
     End Sub
 
 End Class

@@ -91,7 +91,7 @@ Partial Public Class MainForm
             If danjyon.YuugekiStatus.Text = "" Then
                 SPTData(1).Act = "待机中"
                 danjyon.YuugekiStatus.Text = "待机中"
-                danjyon.KyugoStatus.ForeColor = Color.White
+                danjyon.YuugekiStatus.ForeColor = Color.White
             End If
         End If
 
@@ -106,7 +106,7 @@ Partial Public Class MainForm
         If SPTData(1).PTM1 = 0 AndAlso SPTData(1).PTM2 = 0 Then
             SPTData(1).Act = ""
             danjyon.YuugekiStatus.Text = ""
-            danjyon.KyugoStatus.ForeColor = Color.White
+            danjyon.YuugekiStatus.ForeColor = Color.White
         End If
 
         '/ 教師増加訓練

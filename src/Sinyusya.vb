@@ -256,7 +256,7 @@ Public Class Sinyusya
         End Select
 
         '選択された種族を変数「sikaku」(string)へ
-        Sikaku = SyuzokuC.Text & "国"
+        Sikaku = Replace(Replace(SyuzokuC.Text & "国", "人间", "人間"), "龙人", "竜人")
 
         '選択された種族の国が同じならメッセージを「help」へ移し、他の種族なら同じ手順でパラメータを抽出
         Select Case Sikaku

@@ -155,10 +155,9 @@ Public Class Subhensei
             SPTData(1).PTM2 = 0
         End If
 
-        ' JyuH is only set here, never cleared, when the rescue team has a member and the box is
-        ' ticked.
+        ' JyuH follows the box whenever the rescue team has a member.
         If SPTData(0).PTM1 <> 0 OrElse SPTData(0).PTM2 <> 0 Then
-            If JyuC.Checked = True Then SPTData(0).JyuH = True
+            SPTData(0).JyuH = JyuC.Checked
         End If
         ' A team with both slots empty gets its Act cleared.
         If SPTData(0).PTM1 = 0 AndAlso SPTData(0).PTM2 = 0 Then SPTData(0).Act = ""

@@ -4,11 +4,6 @@ Public Class Title
     ''' change to FolderName is not picked up.
     ''' </summary>
     Dim FileName As String = FolderName & "suiren.mid"
-    ''' <summary>
-    ''' Length as reported by MCI in the device's current time format. MidiTimer compares the play
-    ''' position against this value, so both must use the same format.
-    ''' </summary>
-    Dim midiLength As Long
     Private Sub Title_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Dim SendStr As String
 
