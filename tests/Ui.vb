@@ -1,0 +1,110 @@
+Imports System.Reflection
+Imports System.Threading
+
+''' <summary>
+''' Runs every test's steps on one UI thread, where the game's default form instances live, and
+''' raises the controls' own events so the program's Handles wiring is what runs.
+''' </summary>
+Module Ui
+    ''' <summary>The game's default form instances, as its own code reaches them.</summary>
+    Public ReadOnly Property F As Global.solsarel.My.MyProject.MyForms
+        Get
+            Return Global.solsarel.My.MyProject.Forms
+        End Get
+    End Property
+    Private UiForm As Form
+    Private Failed As Exception
+    ''' <summary>What each answered MsgBox said, caption then text.</summary>
+    Public Said As New List(Of String)
+
+    Public Sub Run(ByVal Steps As Action)
+        SyncLock Said
+            If UiForm Is Nothing Then
+                ' The test host is not the game's exe: the sounds are found where the build put them.
+                FolderName = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(Ui).Assembly.Location), "sound") & "\"
+                Dim Ready As New ManualResetEvent(False)
+                Dim T As New Thread(Sub()
+                                        ' An error in a timer tick or a handler fails the test that ran it.
+                                        AddHandler Application.ThreadException, Sub(s, e) Failed = e.Exception
+                                        UiForm = New Form
+                                        Dim H = UiForm.Handle
+                                        Ready.Set()
+                                        Application.Run()
+                                    End Sub)
+                T.SetApartmentState(ApartmentState.STA)
+                T.IsBackground = True
+                T.Start()
+                Ready.WaitOne()
+            End If
+            Dim Failure As Exception = Nothing
+            Failed = Nothing
+            UiForm.Invoke(Sub()
+                              Try
+                                  Steps()
+                              Catch ex As Exception
+                                  Failure = ex
+                              End Try
+                          End Sub)
+            If Failure Is Nothing Then Failure = Failed
+            If Failure IsNot Nothing Then Throw New Exception(Failure.ToString())
+        End SyncLock
+    End Sub
+
+    ''' <summary>Raises a control's event through its own On... method, e.g. "OnClick".</summary>
+    Public Sub Raise(ByVal Target As Object, ByVal OnEvent As String, Optional ByVal Args As EventArgs = Nothing)
+        Target.GetType().GetMethod(OnEvent, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public, Nothing, New Type() {If(Args Is Nothing, GetType(EventArgs), Args.GetType())}, Nothing).Invoke(Target, New Object() {If(Args, EventArgs.Empty)})
+    End Sub
+
+    Public Sub Click(ByVal Target As Control)
+        Raise(Target, "OnClick")
+    End Sub
+
+    ''' <summary>
+    ''' Answers each MsgBox that Steps opens with the next of Answers (the last one repeats), and
+    ''' records what it said.
+    ''' </summary>
+    Public Sub Answering(ByVal Steps As Action, ParamArray Answers() As DialogResult)
+        Dim n As Integer = 0
+        Dim Tm As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler Tm.Tick, Sub()
+                                For Each Box As Form In Application.OpenForms
+                                    If Box.GetType().Name = "MessageBoxForm" AndAlso Box.Visible Then
+                                        Dim Text = Box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+                                        Said.Add(Box.Text & ":" & If(Text Is Nothing, "", Text.GetValue(Box)))
+                                        Box.DialogResult = Answers(Math.Min(n, Answers.Length - 1))
+                                        n += 1
+                                        Exit For
+                                    End If
+                                Next
+                            End Sub
+        Tm.Start()
+        Try
+            Steps()
+        Finally
+            Tm.Dispose()
+        End Try
+    End Sub
+    ''' <summary>Where the game keeps its saves; the tests remove it when they are done.</summary>
+    Public ReadOnly DataDir As String = IO.Path.Combine(Application.StartupPath, "data")
+
+    ''' <summary>
+    ''' Hides every screen, forgets what earlier tests left in the game's data, and starts a new
+    ''' game as a player does: Title 开始, a nation, 开始.
+    ''' </summary>
+    Public Sub NewGame(Optional ByVal Nation As String = "ningenkoku")
+        For Each Open As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form))
+            If Open IsNot UiForm Then Open.Hide()
+        Next
+        Array.Clear(CData, 0, CData.Length)
+        Array.Clear(PTData, 0, PTData.Length)
+        Array.Clear(SPTData, 0, SPTData.Length)
+        Array.Clear(KinKyuT, 0, KinKyuT.Length)
+        Array.Clear(KyosiN, 0, KyosiN.Length)
+        KinKyu = False
+        KinKan = False
+        F.Title.Show()
+        Click(F.Title.Newgame)
+        CType(F.Kuni.Controls(Nation), RadioButton).Checked = True
+        Click(F.Kuni.Label40)
+    End Sub
+End Module
