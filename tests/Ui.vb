@@ -95,6 +95,10 @@ Module Ui
         For Each Open As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form))
             If Open IsNot UiForm Then Open.Hide()
         Next
+        ' Each test starts from fresh screens, as a newly started game has them.
+        For Each Screen In F.GetType().GetProperties()
+            If Screen.Name <> "Title" Then Screen.SetValue(F, Nothing)
+        Next
         Array.Clear(CData, 0, CData.Length)
         Array.Clear(PTData, 0, PTData.Length)
         Array.Clear(SPTData, 0, SPTData.Length)
@@ -106,5 +110,31 @@ Module Ui
         Click(F.Title.Newgame)
         CType(F.Kuni.Controls(Nation), RadioButton).Checked = True
         Click(F.Kuni.Label40)
+    End Sub
+
+    ''' <summary>Hovers a main-menu label and clicks the submenu entry with that caption.</summary>
+    Public Sub Menu(ByVal Main As Label, ByVal Entry As String)
+        Raise(Main, "OnMouseEnter")
+        For Each Item As Label In {F.MainForm.SubMenu1, F.MainForm.SubMenu2, F.MainForm.SubMenu3, F.MainForm.SubMenu4, F.MainForm.SubMenu5}
+            If Item.Text = Entry Then
+                Click(Item)
+                Exit Sub
+            End If
+        Next
+        Throw New Exception("no menu entry " & Entry)
+    End Sub
+
+    ''' <summary>Selects the list row of the hero CData(i).</summary>
+    Public Sub SelectHero(ByVal List As ListView, ByVal i As Integer)
+        List.SelectedItems.Clear()
+        List.Items.Cast(Of ListViewItem).First(Function(Row) Row.Text = CData(i).Name).Selected = True
+    End Sub
+
+    ''' <summary>Forms party PTNO by 自动编成 and sends it out from Sakusen, as a player does.</summary>
+    Public Sub SendParty()
+        Menu(F.MainForm.syutugeki, "探索部队编成")
+        Click(F.Hensei.JidoHen)
+        Click(F.Hensei.Henkaku)
+        Click(F.Sakusen.Syutugeki)
     End Sub
 End Module
