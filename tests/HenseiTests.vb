@@ -13,6 +13,7 @@ Public Class HenseiTests
                    Dim H = F.Hensei
                    CData(1).SK1 = "连击" : CData(1).SK2 = "" : CData(1).SK3 = ""
                    CData(2).SK1 = "连击" : CData(2).SK2 = "" : CData(2).SK3 = ""
+                   CData(3).SK1 = "医療知識" : CData(3).SK2 = "" : CData(3).SK3 = ""
                    SelectHero(H.Clist, 1)
                    Click(H.Z1)
                    Assert.Equal(CData(1).Name, H.Z1.Text)
