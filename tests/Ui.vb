@@ -14,6 +14,7 @@ Module Ui
     End Property
     Private UiForm As Form
     Private Failed As Exception
+    Private Hung As Boolean
     ''' <summary>What each answered MsgBox said, caption then text.</summary>
     Public Said As New List(Of String)
 
@@ -38,13 +39,18 @@ Module Ui
             End If
             Dim Failure As Exception = Nothing
             Failed = Nothing
-            UiForm.Invoke(Sub()
-                              Try
-                                  Steps()
-                              Catch ex As Exception
-                                  Failure = ex
-                              End Try
-                          End Sub)
+            ' A test whose steps never come back fails, and so do the ones after it, instead of
+            ' holding the whole run.
+            If Hung Then Throw New TimeoutException("an earlier test never came back")
+            Dim Done = UiForm.BeginInvoke(Sub()
+                                              Try
+                                                  Steps()
+                                              Catch ex As Exception
+                                                  Failure = ex
+                                              End Try
+                                          End Sub)
+            Hung = Not Done.AsyncWaitHandle.WaitOne(TimeSpan.FromMinutes(3))
+            If Hung Then Throw New TimeoutException("the test's steps did not come back")
             If Failure Is Nothing Then Failure = Failed
             If Failure IsNot Nothing Then Throw New Exception(Failure.ToString())
         End SyncLock
@@ -66,14 +72,19 @@ Module Ui
     Public Sub Answering(ByVal Steps As Action, ParamArray Answers() As DialogResult)
         Dim n As Integer = 0
         Dim Tm As New Windows.Forms.Timer With {.Interval = 50}
+        Dim Given As New Dictionary(Of Form, DialogResult)
+        ' The answer is given again on every tick until the box has gone, in case a tick comes
+        ' before the box's modal loop has started.
         AddHandler Tm.Tick, Sub()
-                                For Each Box As Form In Application.OpenForms
-                                    If Box.GetType().Name = "MessageBoxForm" AndAlso Box.Visible Then
-                                        Dim Text = Box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
-                                        Said.Add(Box.Text & ":" & If(Text Is Nothing, "", Text.GetValue(Box)))
-                                        Box.DialogResult = Answers(Math.Min(n, Answers.Length - 1))
-                                        n += 1
-                                        Exit For
+                                For Each Box As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                    If Box.GetType().Name = "MessageBoxForm" Then
+                                        If Not Given.ContainsKey(Box) Then
+                                            Dim Text = Box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+                                            Said.Add(Box.Text & ":" & If(Text Is Nothing, "", Text.GetValue(Box)))
+                                            Given(Box) = Answers(Math.Min(n, Answers.Length - 1))
+                                            n += 1
+                                        End If
+                                        Box.DialogResult = Given(Box)
                                     End If
                                 Next
                             End Sub
