@@ -141,18 +141,7 @@ Partial Public Class MainForm
                 danjyon.SMahyou.Text = 0
                 For i = 0 To 4
                     If PTData(i).Kaiso = 0 Then
-                        Select Case i
-                            Case 0
-                                danjyon.Bu1Panel.Visible = False
-                            Case 1
-                                danjyon.Bu2Panel.Visible = False
-                            Case 2
-                                danjyon.Bu3Panel.Visible = False
-                            Case 3
-                                danjyon.Bu4Panel.Visible = False
-                            Case Else
-                                danjyon.Bu5Panel.Visible = False
-                        End Select
+                        danjyon.ZentaiTab.Controls("Bu" & (i + 1) & "Panel").Visible = False
                     Else
                         DSettei(i, 1)
                     End If

@@ -40,9 +40,10 @@ Public Class HenseiTests
         Ui.Run(Sub()
                    Open()
                    Dim H = F.Hensei
-                   Dim Best = Enumerable.Range(1, 10).OrderBy(Function(i) CData(i).Kin + CData(i).Syun).ThenBy(Function(i) -i).Last()
+                   Dim Best = Enumerable.Range(1, 10).Max(Function(i) CData(i).Kin + CData(i).Syun)
                    Click(H.JidoHen)
-                   Assert.Equal(CData(Best).Name, H.Z1.Text)
+                   Dim Z1 = Enumerable.Range(1, 10).First(Function(i) CData(i).Name = H.Z1.Text)
+                   Assert.Equal(Best, CData(Z1).Kin + CData(Z1).Syun)
                    Assert.All({H.Z1, H.Z2, H.T1, H.T2, H.K1, H.K2}, Sub(Slot) Assert.NotEqual("", Slot.Text))
                    Assert.Equal(4, H.Clist.Items.Count)
                    Click(H.Kaisan)

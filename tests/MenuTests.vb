@@ -31,14 +31,20 @@ Public Class MenuTests
     End Sub
 
     <Fact>
-    Public Sub FormationTakesTheFirstFreePartyOrSaysAllAreOut()
+    Public Sub FormationTakesTheFirstFreeParty()
         Ui.Run(Sub()
                    NewGame()
                    PTData(0).Kaiso = 3
                    Menu(F.MainForm.syutugeki, "探索部队编成")
                    Assert.Equal(1, PTNO)
-                   F.Hensei.Hide()
-                   F.MainForm.Show()
+                   Assert.True(F.Hensei.Visible)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FormationWithAllPartiesOutSaysSo()
+        Ui.Run(Sub()
+                   NewGame()
                    For i = 0 To 4
                        PTData(i).Kaiso = 1
                    Next

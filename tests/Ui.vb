@@ -50,7 +50,7 @@ Module Ui
                                               End Try
                                           End Sub)
             Hung = Not Done.AsyncWaitHandle.WaitOne(TimeSpan.FromMinutes(3))
-            If Hung Then Throw New TimeoutException("the test's steps did not come back")
+            If Hung Then Throw New TimeoutException("the test's steps did not come back: " & String.Join(" | ", Said) & " || " & String.Join(" | ", Application.OpenForms.Cast(Of Form).Select(Function(o) o.GetType().Name & ":" & o.Text & ":" & o.Visible)))
             If Failure Is Nothing Then Failure = Failed
             If Failure IsNot Nothing Then Throw New Exception(Failure.ToString())
         End SyncLock
@@ -71,28 +71,45 @@ Module Ui
     ''' </summary>
     Public Sub Answering(ByVal Steps As Action, ParamArray Answers() As DialogResult)
         Dim n As Integer = 0
-        Dim Tm As New Windows.Forms.Timer With {.Interval = 50}
+        Dim Finished As Boolean = False
         Dim Given As New Dictionary(Of Form, DialogResult)
-        ' The answer is given again on every tick until the box has gone, in case a tick comes
-        ' before the box's modal loop has started.
-        AddHandler Tm.Tick, Sub()
-                                For Each Box As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                    If Box.GetType().Name = "MessageBoxForm" Then
-                                        If Not Given.ContainsKey(Box) Then
-                                            Dim Text = Box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
-                                            Said.Add(Box.Text & ":" & If(Text Is Nothing, "", Text.GetValue(Box)))
-                                            Given(Box) = Answers(Math.Min(n, Answers.Length - 1))
-                                            n += 1
-                                        End If
-                                        Box.DialogResult = Given(Box)
-                                    End If
-                                Next
-                            End Sub
-        Tm.Start()
+        ' A watcher beside the UI thread finds each box and hands its answer to the box's own
+        ' message loop, again and again until the box has gone.
+        Dim Watcher As New Thread(Sub()
+                                      Do Until Finished
+                                          Thread.Sleep(20)
+                                          For Each Box As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                              If Box.GetType().Name = "MessageBoxForm" AndAlso Box.IsHandleCreated Then
+                                                  SyncLock Given
+                                                      If Not Given.ContainsKey(Box) Then
+                                                          Dim Text = Box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+                                                          Said.Add(Box.Text & ":" & If(Text Is Nothing, "", Text.GetValue(Box)))
+                                                          Given(Box) = Answers(Math.Min(n, Answers.Length - 1))
+                                                          n += 1
+                                                      End If
+                                                  End SyncLock
+                                                  Try
+                                                      Box.BeginInvoke(Sub() Box.DialogResult = Given(Box))
+                                                  Catch ex As Exception
+                                                  End Try
+                                              End If
+                                          Next
+                                      Loop
+                                  End Sub)
+        Watcher.IsBackground = True
+        Watcher.Start()
+        ' Windows just shown or hidden settle before a box opens over them.
+        For Settle = 1 To 10
+            Application.DoEvents()
+            Thread.Sleep(10)
+        Next
         Try
             Steps()
         Finally
-            Tm.Dispose()
+            Finished = True
+            Watcher.Join()
+            ' Answers still queued for a box that has gone are spent here, not on the next box.
+            Application.DoEvents()
         End Try
     End Sub
     ''' <summary>Where the game keeps its saves; the tests remove it when they are done.</summary>
@@ -106,7 +123,9 @@ Module Ui
         For Each Open As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form))
             If Open IsNot UiForm Then Open.Hide()
         Next
-        ' Each test starts from fresh screens, as a newly started game has them.
+        ' Each test starts from fresh screens, as a newly started game has them; the dungeon's
+        ' clock of an earlier test's month stops with its screen.
+        F.danjyon.Timer.Enabled = False
         For Each Screen In F.GetType().GetProperties()
             If Screen.Name <> "Title" Then Screen.SetValue(F, Nothing)
         Next
