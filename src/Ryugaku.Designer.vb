@@ -68,6 +68,7 @@ Partial Class Ryugaku
         Me.help.Name = "help"
         Me.help.ReadOnly = True
         Me.help.Size = New System.Drawing.Size(393, 197)
+        Me.help.TabStop = False
         Me.help.TabIndex = 56
         Me.help.Text = "从下面的列表中选择留学的学生，" & vbCrLf & "从右边的列表中选择留学国家，" & vbCrLf & "然后点击「了承」。" & vbCrLf & "留学中的学生在留学国家的学校成长，" & vbCrLf & "每月需要支付留学费。" & vbCrLf & "三年生在12月留学结束回国。"
         '
@@ -127,6 +128,8 @@ Partial Class Ryugaku
         '
         'Kuniitiran
         '
+        Me.Kuniitiran.BackColor = System.Drawing.Color.Black
+        Me.Kuniitiran.ForeColor = System.Drawing.Color.White
         Me.Kuniitiran.Font = New System.Drawing.Font("MS UI Gothic", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Kuniitiran.FormattingEnabled = True
         Me.Kuniitiran.ItemHeight = 21
