@@ -158,6 +158,7 @@ Partial Public Class Hensei
         Dim Names() As String = {Z1.Text, Z2.Text, T1.Text, T2.Text, K1.Text, K2.Text}
         MidiTimer.Enabled = Visible
         If Visible Then
+            ' Kaisan and SaiC_CheckedChanged dispose the sorter before they touch the list.
             Sorter = New FileSorter(Clist)
             Kaisan_Click(Nothing, Nothing)
             PTData(PTNO).PTSKKen = 0

@@ -14,7 +14,6 @@ Public Class Ryugaku
             For Each Kuni As String In New String() {"人間国", "妖精国", "竜人国", "神龙国", "魔人国"}
                 If Kuni <> MainForm.KuniL.Text Then Kuniitiran.Items.Add(Kuni)
             Next
-            Sorter = New FileSorter(Clist)
             ListH()
         Else
             Sorter.Dispose()
@@ -26,7 +25,6 @@ Public Class Ryugaku
     ''' </summary>
     Private Sub ListH()
         Dim c As Integer = 0
-        Sorter.Dispose()
         Clist.Items.Clear()
         For PC As Integer = 1 To Val(SyukuLV) * 20
             Select Case CData(PC).States
@@ -53,6 +51,7 @@ Public Class Ryugaku
             CData(PC).RyuKuni = Kuniitiran.SelectedItem
             CData(PC).RyuKikan = False
             MsgBox(CData(PC).Name & "去" & CData(PC).RyuKuni & "留学了", MsgBoxStyle.OkOnly, "留学要请")
+            Sorter.Dispose()
             ListH()
         End If
     End Sub
