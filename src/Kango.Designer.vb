@@ -214,6 +214,8 @@ Partial Class Kango
         '
         'Kuniitiran
         '
+        Me.Kuniitiran.BackColor = System.Drawing.Color.Black
+        Me.Kuniitiran.ForeColor = System.Drawing.Color.White
         Me.Kuniitiran.Font = New System.Drawing.Font("MS UI Gothic", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Kuniitiran.FormattingEnabled = True
         Me.Kuniitiran.ItemHeight = 21
