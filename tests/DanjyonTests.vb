@@ -4,7 +4,7 @@ Public Class DanjyonTests
     ''' A new game whose heroes are strong enough to come through the dungeon, Parties of them sent
     ''' out, and the month started: 日程进行, then 开始.
     ''' </summary>
-    Private Shared Sub Depart(ByVal Parties As Integer)
+    Friend Shared Sub Depart(ByVal Parties As Integer)
         NewGame()
         For i = 1 To 10
             CData(i).Kin *= 100 : CData(i).Syun *= 100 : CData(i).Syuu *= 100

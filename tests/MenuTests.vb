@@ -99,4 +99,31 @@ Public Class MenuTests
                    Assert.False(D.Visible)
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub ChosenMusicIsKeptAndSaved()
+        Ui.Run(Sub()
+                   Try
+                       NewGame()
+                       F.MainForm.MidiSC.SelectedItem = "在日照的森林（妖精国之曲）"
+                       Assert.Equal("forest4.mid", BGMName)
+                       Answering(Sub() Click(F.MainForm.Save), DialogResult.OK, DialogResult.Yes)
+                       Assert.Equal("forest4.mid", IO.File.ReadAllLines(IO.Path.Combine(DataDir, "dat.txt"))(1))
+                       F.MainForm.MidiSC.SelectedItem = "无"
+                       Assert.Equal("", BGMName)
+                   Finally
+                       If IO.Directory.Exists(DataDir) Then IO.Directory.Delete(DataDir, True)
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ClosingTheMainScreenClosesTheTitle()
+        Ui.Run(Sub()
+                   NewGame()
+                   Dim Title = F.Title
+                   F.MainForm.Close()
+                   Assert.True(Title.IsDisposed)
+               End Sub)
+    End Sub
 End Class

@@ -153,4 +153,70 @@ Public Class PersonnelTests
                    Assert.Equal(Drawing.Color.Red, F.danjyon.KyugoStatus.ForeColor)
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub SearchedRaceIsOfferedAndTaken()
+        Ui.Run(Sub()
+                   NewGame("youseikoku")
+                   Menu(F.MainForm.Jinji, "新勇者探索")
+                   F.Sinyusya.SyuzokuC.SelectedItem = "妖精"
+                   Answering(Sub() Click(F.Sinyusya.Ryosyo), DialogResult.OK)
+                   Click(F.Sinyusya.Modoru)
+                   PlayMonth()
+                   Click(F.Ibento.Ryosyo)
+                   Dim K = F.Kanyu
+                   Assert.True(K.Visible)
+                   ' Another nation may send an exchange student in the same month.
+                   Dim Offered = K.Clist.Items.Cast(Of ListViewItem).Where(Function(Row) Row.SubItems(1).Text <> "受入留学").ToList()
+                   Assert.Equal(5, Offered.Count)
+                   Assert.All(Offered, Sub(Row) Assert.Equal("妖精", Row.SubItems(2).Text))
+                   Dim Name = Offered(0).Text
+                   Offered(0).Selected = True
+                   Answering(Sub() Click(K.Ryosyo), DialogResult.OK)
+                   Assert.Equal(Name, CData(11).Name)
+                   Assert.Equal("妖精", CData(11).Syuzoku)
+                   Answering(Sub() Click(K.Kanryo), DialogResult.OK)
+                   Assert.True(F.MainForm.Visible)
+                   Assert.Equal("11", F.MainForm.Waku.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TeacherIsAppointedAndDismissed()
+        Ui.Run(Sub()
+                   NewGame()
+                   Menu(F.MainForm.Jinji, "教师任免")
+                   Dim K = F.Kyosi
+                   SelectHero(K.Clist, 4)
+                   Click(K.KinriK)
+                   Assert.Equal(CData(4).Name, K.KinriK.Text)
+                   Assert.DoesNotContain(CData(4).Name, Names(K.Clist))
+                   Click(K.KinriK)
+                   Assert.Equal("", K.KinriK.Text)
+                   Assert.Contains(CData(4).Name, Names(K.Clist))
+                   SelectHero(K.Clist, 4)
+                   Click(K.Sogo1)
+                   Click(K.Ryosyo)
+                   Assert.Equal(4, KyosiN(0))
+                   Assert.Equal(0, KyosiN(2))
+                   Assert.Equal("教师", CData(4).States)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DismissedHeroIsRememberedAndGone()
+        Ui.Run(Sub()
+                   NewGame()
+                   Dim Name = CData(6).Name
+                   Menu(F.MainForm.Jinji, "战力外通告")
+                   SelectHero(F.Intai.Clist, 6)
+                   Answering(Sub() Click(F.Intai.Ryosyo), DialogResult.OK)
+                   Assert.True(F.Omoide.Visible)
+                   Assert.Equal(Name, F.Omoide.Yname.Text)
+                   Click(F.Omoide.Kakunin)
+                   Assert.DoesNotContain(Name, CData.Select(Function(c) c.Name))
+                   Assert.True(F.MainForm.Visible)
+                   Assert.Equal("9", F.MainForm.Waku.Text)
+               End Sub)
+    End Sub
 End Class

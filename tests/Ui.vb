@@ -134,6 +134,9 @@ Module Ui
         Array.Clear(SPTData, 0, SPTData.Length)
         Array.Clear(KinKyuT, 0, KinKyuT.Length)
         Array.Clear(KyosiN, 0, KyosiN.Length)
+        Array.Clear(KinKanT, 0, KinKanT.Length)
+        Array.Clear(GG, 0, GG.Length)
+        Array.Clear(Made, 0, Made.Length)
         KinKyu = False
         KinKan = False
         F.Title.Show()
@@ -158,6 +161,21 @@ Module Ui
     Public Sub SelectHero(ByVal List As ListView, ByVal i As Integer)
         List.SelectedItems.Clear()
         List.Items.Cast(Of ListViewItem).First(Function(Row) Row.Text = CData(i).Name).Selected = True
+    End Sub
+
+    ''' <summary>
+    ''' Plays the month out as a player does: 日程进行, 开始, the dungeon's clock until 核实, then
+    ''' 核实, which brings up the month's report.
+    ''' </summary>
+    Public Sub PlayMonth()
+        Click(F.MainForm.Sinkou)
+        Click(F.danjyon.Kakunin)
+        For Tick = 1 To 100
+            If F.danjyon.Kakunin.Text = "核实" Then Exit For
+            Raise(F.danjyon.Timer, "OnTick")
+        Next
+        Click(F.danjyon.Kakunin)
+        If IO.Directory.Exists(DataDir) Then IO.Directory.Delete(DataDir, True)
     End Sub
 
     ''' <summary>Forms party PTNO by 自动编成 and sends it out from Sakusen, as a player does.</summary>
