@@ -1,9 +1,5 @@
 ''' <summary>外交・情报 screens: aid, other nations' requests, the hero list, the records.</summary>
 Public Class DiplomacyTests
-    Private Shared Function Names(ByVal List As ListView) As List(Of String)
-        Return List.Items.Cast(Of ListViewItem).Select(Function(r) r.Text).ToList()
-    End Function
-
     <Fact>
     Public Sub TickedAidIsAddedAndPaid()
         Ui.Run(Sub()

@@ -1,9 +1,8 @@
-''' <summary>人事 and 编成 screens: study abroad, nursing dispatch, support squads, recruiting.</summary>
+''' <summary>
+''' 人事 and 编成 screens: study abroad, nursing dispatch, support squads,
+''' recruiting, teachers, dismissal.
+''' </summary>
 Public Class PersonnelTests
-    Private Shared Function Names(ByVal List As ListView) As List(Of String)
-        Return List.Items.Cast(Of ListViewItem).Select(Function(r) r.Text).ToList()
-    End Function
-
     <Fact>
     Public Sub StudentSentAbroadLeavesTheList()
         Ui.Run(Sub()

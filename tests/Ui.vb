@@ -157,6 +157,11 @@ Module Ui
         Throw New Exception("no menu entry " & Entry)
     End Sub
 
+    ''' <summary>The names in a list's rows, top to bottom.</summary>
+    Public Function Names(ByVal List As ListView) As List(Of String)
+        Return List.Items.Cast(Of ListViewItem).Select(Function(r) r.Text).ToList()
+    End Function
+
     ''' <summary>Selects the list row of the hero CData(i).</summary>
     Public Sub SelectHero(ByVal List As ListView, ByVal i As Integer)
         List.SelectedItems.Clear()
