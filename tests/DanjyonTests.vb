@@ -28,7 +28,7 @@ Public Class DanjyonTests
         Assert.True(Done())
     End Sub
 
-    Private Shared Function Members(ByVal P As Integer) As Integer()
+    Friend Shared Function Members(ByVal P As Integer) As Integer()
         Return {PTData(P).Zenei1, PTData(P).Zenei2, PTData(P).Tyuei1, PTData(P).Tyuei2, PTData(P).Kouei1, PTData(P).Kouei2}.Where(Function(m) m <> 0).ToArray()
     End Function
 

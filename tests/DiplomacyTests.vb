@@ -51,12 +51,10 @@ Public Class DiplomacyTests
     Public Sub RecordsShowTheMonthsWinsAndBestChest()
         Ui.Run(Sub()
                    DanjyonTests.Depart(1)
-                   Dim Deepest = 1
-                   For Tick = 1 To 100
-                       If F.danjyon.Kakunin.Text = "核实" Then Exit For
-                       Raise(F.danjyon.Timer, "OnTick")
-                       Deepest = Math.Max(Deepest, PTData(0).Kaiso)
-                   Next
+                   Dim Team = DanjyonTests.Members(0)
+                   RunClock()
+                   ' Each member keeps the deepest floor he has reached; the party starts on floor 1.
+                   Dim Deepest = Math.Max(1, Team.Max(Function(m) CData(m).Saisin))
                    Dim Log = F.danjyon.Bu1helpS.Text
                    Dim Wins = (Log.Length - Log.Replace("战斗胜利！", "").Length) \ "战斗胜利！".Length
                    Assert.True(Wins > 0)

@@ -175,12 +175,17 @@ Module Ui
     Public Sub PlayMonth()
         Click(F.MainForm.Sinkou)
         Click(F.danjyon.Kakunin)
+        RunClock()
+        Click(F.danjyon.Kakunin)
+        If IO.Directory.Exists(DataDir) Then IO.Directory.Delete(DataDir, True)
+    End Sub
+
+    ''' <summary>Runs the dungeon's clock, a tick at a time, until the month is over (核实).</summary>
+    Public Sub RunClock()
         For Tick = 1 To 100
             If F.danjyon.Kakunin.Text = "核实" Then Exit For
             Raise(F.danjyon.Timer, "OnTick")
         Next
-        Click(F.danjyon.Kakunin)
-        If IO.Directory.Exists(DataDir) Then IO.Directory.Delete(DataDir, True)
     End Sub
 
     ''' <summary>Forms party PTNO by 自动编成 and sends it out from Sakusen, as a player does.</summary>
