@@ -1,6 +1,8 @@
 Partial Public Class danjyon
     Inherits System.Windows.Forms.Form
 
+    Private Shared ReadOnly RyugakuRdn As New Random()
+
     Private Sub Kakunin_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Kakunin.Click
         ' The button caption acts as the form's state, and each click branches on it.
         If Kakunin.Text = "开始" Then
@@ -314,8 +316,7 @@ Partial Public Class danjyon
                 End If
                 ' A hosted student past the first year leaves with a 1-in-5 chance each month.
                 If CData(Kyuu2).States = "受入留学" AndAlso CData(Kyuu2).Gakunen > 1 Then
-                    Dim rdn As New Random()
-                    If 1 = (rdn.Next(1, 5 + 1)) Then
+                    If 1 = (RyugakuRdn.Next(1, 5 + 1)) Then
                         Ibento.help.Text = Ibento.help.Text & "受入留学生だった" & CData(Kyuu2).Name & "留学结束回自己的国家了"
                         ' The record is cleared field by field. A field added to CData must also
                         ' be reset here, or the departed student's value stays in the slot.
