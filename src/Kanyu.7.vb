@@ -94,7 +94,7 @@ Partial Public Class Kanyu
             CData(k).SK3 = Clist.SelectedItems(0).SubItems(11).Text
 
             Dim d(4) As Long
-            r = New Random()
+            If r Is Nothing Then r = New Random()
             ' n is 50 to 99, since the upper bound is excluded, and it divides each national
             ' rating.
             n = r.Next(50, 100)
@@ -131,7 +131,7 @@ Partial Public Class Kanyu
 
                     buf = MeiseiY
                     buf = r.Next(CInt(buf / 10), CInt(buf / 5))
-                    d(0) = Val(buf) / n + Int(((Val(GKinriY) / n) + (Val(BusouhyouY) / n)) / 2) - CLng(Int((Val(MeiseiY) + Int((Val(GKinriY) / n) + (Val(BusouhyouY) / n)) / 2) / 2 - 1 + 1) * Rnd() + 1)
+                    d(0) = Val(buf) + Int(((Val(GKinriY) / n) + (Val(BusouhyouY) / n)) / 2) - CLng(Int((Val(MeiseiY) + Int((Val(GKinriY) / n) + (Val(BusouhyouY) / n)) / 2) / 2 - 1 + 1) * Rnd() + 1)
                     d(1) = Val(buf) + Int(((Val(GKinriY) / n) + (Val(GTangakuY) / n)) / 2) - CLng(Int((Val(MeiseiY) + Int((Val(GKinriY) / n) + (Val(GTangakuY) / n)) / 2) / 2 - 1 + 1) * Rnd() + 1) + Int(Val(MeiseiY) / 2)
                     d(2) = Val(buf) + Val(GTangakuY) / n - CLng(Int((Val(MeiseiY) + (Val(GTangakuY) / n)) / 2 - 1 + 1) * Rnd() + 1) + Int(Val(MeiseiY) / 2)
                     d(3) = Val(buf) + Val(GMariY) / n - CLng(Int((Val(MeiseiY) + (Val(GMariY) / n)) / 2 - 1 + 1) * Rnd() + 1)
@@ -187,7 +187,6 @@ Partial Public Class Kanyu
             ' listed here keeps the gains as rolled.
             Select Case Clist.SelectedItems(0).SubItems(1).Text
                 Case "一年生"
-                    Dim r2 As Random = New Random()
                     Randomize()
 
                     CData(k).States = "一年生"
@@ -203,11 +202,10 @@ Partial Public Class Kanyu
                         d(u) = Int(d(u) * 0.8)
 
                         If d(u) < 10 Then
-                            d(u) = r2.Next(250, 350)
+                            d(u) = r.Next(250, 350)
                         End If
                     Next
                 Case "勇者新人"
-                    Dim r2 As Random = New Random()
                     Randomize()
 
                     CData(k).States = "待机中"
@@ -222,11 +220,10 @@ Partial Public Class Kanyu
                         d(u) = Int(d(u) / 3)
 
                         If d(u) < 10 Then
-                            d(u) = r2.Next(100, 200)
+                            d(u) = r.Next(100, 200)
                         End If
                     Next
                 Case "勇者老将"
-                    Dim r2 As Random = New Random()
                     Randomize()
 
                     CData(k).States = "待机中"
@@ -238,10 +235,9 @@ Partial Public Class Kanyu
 
                     ' The rolled gains are discarded, and each becomes 50 to 99.
                     For u = 0 To 4
-                        d(u) = r2.Next(50, 100)
+                        d(u) = r.Next(50, 100)
                     Next
                 Case "受入留学"
-                    Dim r2 As Random = New Random()
                     Randomize()
 
                     CData(k).States = "受入留学"
@@ -257,7 +253,7 @@ Partial Public Class Kanyu
                         d(u) = Int(d(u) * 0.8)
 
                         If d(u) < 10 Then
-                            d(u) = r2.Next(250, 350)
+                            d(u) = r.Next(250, 350)
                         End If
                     Next
             End Select
