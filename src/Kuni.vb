@@ -468,6 +468,7 @@ Public Class Kuni
             ' With two independent draws from three skills, SK1 and SK2 coincide one time in
             ' three, and SK2 is then left empty.
             If CData(i).SK1 = CData(i).SK2 Then CData(i).SK2 = ""   '既に生成されたスキル1と2が重複してる場合、スキル2を削除
+            CData(i).SK3 = ""
             '生成する勇者のスキル3を設定 スキル1から3のいずれかを空欄のスキルに登録
             Rand4 = Int(12 * Rnd() + 1)
             If Rand4 = 1 Then
