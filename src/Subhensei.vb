@@ -314,7 +314,7 @@ Public Class Subhensei
 
         If Btn.Text <> "" Then
             My.Computer.Audio.Play(FolderName & "push55.wav")
-            Btn.BackColor = Color.Gray
+            If Clist.SelectedItems.Count = 0 Then Btn.BackColor = Color.Gray
         End If
     End Sub
 
@@ -382,6 +382,8 @@ Public Class Subhensei
         n = 1
         kakup = False
 
+        Sorter.Dispose()
+
         If Inomi.Checked = True Then
             Clist.Items.Clear()
 
@@ -407,6 +409,10 @@ Public Class Subhensei
 
                 If kakup = False Then
                     PH.ParaH(Clist, n, i)
+
+                    If CData(n).Sainou = 0 Then
+                        Clist.Items.Item(i).ForeColor = Color.Cyan
+                    End If
                     i += 1
                 End If
 
@@ -435,6 +441,10 @@ Public Class Subhensei
 
                 If kakup = False Then
                     PH.ParaH(Clist, n, i)
+
+                    If CData(n).Sainou = 0 Then
+                        Clist.Items.Item(i).ForeColor = Color.Cyan
+                    End If
                     i += 1
                 End If
 
