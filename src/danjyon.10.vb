@@ -229,7 +229,7 @@ Partial Public Class danjyon
                                 ' grows by the same amount.
                                 CData(G5).KinS += Int(CData(G5).KinS * (KouteiLV / 2000))
                                 CData(G5).SyunS += Int(CData(G5).SyunS * (KouteiLV / 2000))
-                                CData(G5).SyunS += Int(CData(G5).SyunS * (KouteiLV / 2000))
+                                CData(G5).SyuuS += Int(CData(G5).SyuuS * (KouteiLV / 2000))
                                 CData(G5).MaS += Int(CData(G5).MaS * (KouteiLV * 2 / 2000))
                                 CData(G5).Ma += Int(CData(G5).Ma * (KouteiLV / 1500))
                                 If CData(G5).Ma > CData(G5).MaS Then CData(G5).Ma = CData(G5).MaS
