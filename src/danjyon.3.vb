@@ -346,6 +346,7 @@ Partial Public Class danjyon
             If PTData(X).Siki > 100 Then PTData(X).Siki = 100
             SikiH(X)
             YMesg = "游击部队出击要请！" & vbCrLf & "部队士气上升！"
+            Mesg = Mesg & vbCrLf & YMesg
         End If
         ' The party is switched to the battle state last, after all the morale changes, so the
         ' next tick runs Battle for it from turn 1.
