@@ -424,9 +424,9 @@ Partial Public Class danjyon
                 If PTData(X).Zenei2 <> 0 AndAlso CData(PTData(X).Zenei2).States2 <> "战斗不能" Then
                     'キン
                     If CData(PTData(X).Zenei2).States2 = "轻伤" Then
-                        ATFlg = CData(PTData(X).Zenei2).Kin * 0.8
+                        ATFlg = ATFlg + CData(PTData(X).Zenei2).Kin * 0.8
                     ElseIf CData(PTData(X).Zenei2).States2 = "重伤" Then
-                        ATFlg = CData(PTData(X).Zenei2).Kin * 0.5
+                        ATFlg = ATFlg + CData(PTData(X).Zenei2).Kin * 0.5
                     Else
                         ATFlg = ATFlg + CData(PTData(X).Zenei2).Kin
                     End If
@@ -885,7 +885,7 @@ Partial Public Class danjyon
                 '-----魔法攻撃-----
                 EF = False
                 Temp2 = Temp & "自部队魔法攻击中！"
-                Att = Int(Edata(X).Ma - (Att * (PTData(X).PTSKMasyo / 10)))
+                Att = Int(Edata(X).Ma - (Edata(X).Ma * (PTData(X).PTSKMasyo / 10)))
 
 
                 Do
