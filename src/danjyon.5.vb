@@ -340,9 +340,9 @@ Partial Public Class danjyon
             Case "神龙国"
                 MeiseiS = MeiseiS - KaisoTMP
                 If MeiseiS < 100 Then MeiseiS = 100
-            Case "魔人国2"
+            Case "魔人国"
                 MeiseiM = MeiseiM - KaisoTMP
-                If MeiseiM < 1000 Then MeiseiM = 100
+                If MeiseiM < 100 Then MeiseiM = 100
         End Select
     End Sub
 
