@@ -91,6 +91,22 @@ Public Class PersonnelTests
     End Sub
 
     <Fact>
+    Public Sub OnlyAMedicTakesARescueSlot()
+        Ui.Run(Sub()
+                   NewGame()
+                   SPTData(0).PTM1 = 4
+                   Dim Other = Enumerable.Range(5, 6).First(Function(n) CData(n).SK2 <> "医療知識" AndAlso CData(n).SK3 <> "医療知識")
+                   Menu(F.MainForm.syutugeki, "补助部队编成")
+                   Dim S = F.Subhensei
+                   SelectHero(S.Clist, Other)
+                   Raise(S.Kyu1, "OnMouseEnter")
+                   Click(S.Kyu1)
+                   Assert.NotEqual(CData(Other).Name, S.Kyu1.Text)
+                   Assert.Contains(CData(Other).Name, Names(S.Clist))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub OwnRaceIsRecognisedWhenRecruiting()
         Ui.Run(Sub()
                    NewGame("ningenkoku")
