@@ -1,6 +1,0 @@
-Partial Public Class MainForm
-    Inherits System.Windows.Forms.Form
-#Region " Windows フォーム デザイナで生成されたコード "
-
-#End Region
-End Class
