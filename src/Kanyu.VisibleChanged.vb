@@ -12,26 +12,25 @@ Partial Public Class Kanyu
         Dim L As String
         Dim MeC, BoC, MajC, KiC, KjC, MaC, MjC, TaC As Long
         Dim KatiC As Integer
-        Dim EditZ As Boolean
+        Dim Rejected As Boolean
         Dim RandomNo As Integer
-        Dim zO As Boolean
+        Dim Taken As Boolean
         Dim Buki, Kuni, Skil As Integer
         Dim Glist As List(Of String)
-        Dim Tyu, Ylew, NS As Integer
-        Dim Wol As Integer
-        Dim Fixer As Integer
-        Dim IniItem As Integer
-        Dim GCap As String
-        Dim Appender As ArrayList
+        Dim Tyu, NS As Integer
+        Dim Attempt As Integer
+        Dim HeroNo As Integer
+        Dim Row As Integer
+        Dim Applicant As ArrayList
 
 
-        ' Appender holds one applicant at fixed slots: 0 name, 1 race, 2-6 the five stats, 7 the
+        ' Applicant holds one applicant at fixed slots: 0 name, 1 race, 2-6 the five stats, 7 the
         ' rank label, 8 an extra value drawn from MeC, and 9-11 the skills. Every index lookup
         ' below depends on the order of the Add calls.
         If Me.Visible Then
             ReDim S(3)
-            zO = False
-            Appender = New ArrayList
+            Taken = False
+            Applicant = New ArrayList
             MidiTimer.Enabled = True
             help.Text = "" &
              "在下列菜单选择需要处理的勇者、" & vbCrLf &
@@ -54,31 +53,31 @@ Partial Public Class Kanyu
                 SinyuTan(0) = 0
                 ' These are five attempts, not five applicants. An attempt rejected by the race
                 ' check adds no row, so the list can hold fewer than five.
-                For Wol = 0 To 4
-                    EditZ = False
+                For Attempt = 0 To 4
+                    Rejected = False
                     ' Redraw from Cname(0..999) until the name matches neither a hero in CData(1
                     ' .. SyukuLV*20) nor an applicant already listed.
                     Do
-                        zO = False
-                        L = Cname(r.[Next](0, 1000))
+                        Taken = False
+                        L = Cname(r.Next(0, 1000))
 
-                        For Fixer = 1 To SyukuLV * 20
-                            If CData(Fixer).Name = L Then zO = True
+                        For HeroNo = 1 To SyukuLV * 20
+                            If CData(HeroNo).Name = L Then Taken = True
                         Next
 
-                        If zO = False Then
-                            For IniItem = 0 To Clist.Items.Count - 1
-                                If Clist.Items(IniItem).SubItems(0).Text = L Then zO = True
+                        If Taken = False Then
+                            For Row = 0 To Clist.Items.Count - 1
+                                If Clist.Items(Row).SubItems(0).Text = L Then Taken = True
                             Next
                         End If
-                    Loop While zO = True
+                    Loop While Taken = True
 
                     ' SinyuTan(2), (3), (1) and (4) fix the race, specialty, rank and second
                     ' skill. An empty entry means that attribute is rolled.
                     S(0) = SinyuTan(2)
                     If S(0) = "" Then
                         ' Next's upper bound is exclusive, so this gives 1..5, one per race case.
-                        S(0) = [r].[Next](1, 6)
+                        S(0) = r.Next(1, 6)
                         Select Case S(0)
                             Case 1
                                 S(0) = "人间"
@@ -96,13 +95,13 @@ Partial Public Class Kanyu
 
                     ' A race matching the player's country in KuniL is always accepted. Any other
                     ' race is accepted only when RandomNo < that race's Yuko value, so YukoN = 30
-                    ' accepts 29 rolls in 100. A rejected attempt sets EditZ and adds nothing, so
-                    ' Appender is still empty for the next attempt.
+                    ' accepts 29 rolls in 100. A rejected attempt sets Rejected and adds nothing, so
+                    ' Applicant is still empty for the next attempt.
                     Select Case S(0)
                         Case "人间"
                             If MainForm.KuniL.Text = "人間国" Then
-                                Appender.Add(L)
-                                Appender.Add("人间")
+                                Applicant.Add(L)
+                                Applicant.Add("人间")
                                 MeC = MeiseiN
                                 BoC = BusouhyouN
                                 MajC = MajyutuhyouN
@@ -113,8 +112,8 @@ Partial Public Class Kanyu
                                 TaC = GTangakuN
                             Else
                                 If RandomNo < YukoN Then
-                                    Appender.Add(L)
-                                    Appender.Add("人间")
+                                    Applicant.Add(L)
+                                    Applicant.Add("人间")
                                     MeC = MeiseiN
                                     BoC = BusouhyouN
                                     MajC = MajyutuhyouN
@@ -124,13 +123,13 @@ Partial Public Class Kanyu
                                     MjC = GMajituN
                                     TaC = GTangakuN
                                 Else
-                                    EditZ = True
+                                    Rejected = True
                                 End If
                             End If
                         Case "妖精"
                             If MainForm.KuniL.Text = "妖精国" Then
-                                Appender.Add(L)
-                                Appender.Add("妖精")
+                                Applicant.Add(L)
+                                Applicant.Add("妖精")
                                 MeC = MeiseiY
                                 BoC = BusouhyouY
                                 MajC = MajyutuhyouY
@@ -141,8 +140,8 @@ Partial Public Class Kanyu
                                 TaC = GTangakuY
                             Else
                                 If RandomNo < YukoY Then
-                                    Appender.Add(L)
-                                    Appender.Add("妖精")
+                                    Applicant.Add(L)
+                                    Applicant.Add("妖精")
                                     MeC = MeiseiY
                                     BoC = BusouhyouY
                                     MajC = MajyutuhyouY
@@ -152,13 +151,13 @@ Partial Public Class Kanyu
                                     MjC = GMajituY
                                     TaC = GTangakuY
                                 Else
-                                    EditZ = True
+                                    Rejected = True
                                 End If
                             End If
                         Case "龙人"
                             If MainForm.KuniL.Text = "竜人国" Then
-                                Appender.Add(L)
-                                Appender.Add("龙人")
+                                Applicant.Add(L)
+                                Applicant.Add("龙人")
                                 MeC = MeiseiR
                                 BoC = BusouhyouR
                                 MajC = MajyutuhyouR
@@ -169,8 +168,8 @@ Partial Public Class Kanyu
                                 TaC = GTangakuR
                             Else
                                 If RandomNo < YukoR Then
-                                    Appender.Add(L)
-                                    Appender.Add("龙人")
+                                    Applicant.Add(L)
+                                    Applicant.Add("龙人")
                                     MeC = MeiseiR
                                     BoC = BusouhyouR
                                     MajC = MajyutuhyouR
@@ -180,13 +179,13 @@ Partial Public Class Kanyu
                                     MjC = GMajituR
                                     TaC = GTangakuR
                                 Else
-                                    EditZ = True
+                                    Rejected = True
                                 End If
                             End If
                         Case "神龙"
                             If MainForm.KuniL.Text = "神龙国" Then
-                                Appender.Add(L)
-                                Appender.Add("神龙")
+                                Applicant.Add(L)
+                                Applicant.Add("神龙")
                                 MeC = MeiseiS
                                 BoC = BusouhyouS
                                 MajC = MajyutuhyouS
@@ -197,8 +196,8 @@ Partial Public Class Kanyu
                                 TaC = GTangakuS
                             Else
                                 If RandomNo < YukoS Then
-                                    Appender.Add(L)
-                                    Appender.Add("神龙")
+                                    Applicant.Add(L)
+                                    Applicant.Add("神龙")
                                     MeC = MeiseiS
                                     BoC = BusouhyouS
                                     MajC = MajyutuhyouS
@@ -208,13 +207,13 @@ Partial Public Class Kanyu
                                     MjC = GMajituS
                                     TaC = GTangakuS
                                 Else
-                                    EditZ = True
+                                    Rejected = True
                                 End If
                             End If
                         Case "魔人"
                             If MainForm.KuniL.Text = "魔人国" Then
-                                Appender.Add(L)
-                                Appender.Add("魔人")
+                                Applicant.Add(L)
+                                Applicant.Add("魔人")
                                 MeC = MeiseiM
                                 BoC = BusouhyouM
                                 MajC = MajyutuhyouM
@@ -225,8 +224,8 @@ Partial Public Class Kanyu
                                 TaC = GTangakuM
                             Else
                                 If RandomNo < YukoM Then
-                                    Appender.Add(L)
-                                    Appender.Add("魔人")
+                                    Applicant.Add(L)
+                                    Applicant.Add("魔人")
                                     MeC = MeiseiM
                                     BoC = BusouhyouM
                                     MajC = MajyutuhyouM
@@ -236,15 +235,15 @@ Partial Public Class Kanyu
                                     MjC = GMajituM
                                     TaC = GTangakuM
                                 Else
-                                    EditZ = True
+                                    Rejected = True
                                 End If
                             End If
                     End Select
-                    If EditZ = False Then
+                    If Rejected = False Then
                         S(1) = SinyuTan(3)
                         If S(1) = "" Then
                             ' 1..4, one per specialty case.
-                            S(1) = [r].[Next](1, 5)
+                            S(1) = r.Next(1, 5)
                             Select Case S(1)
                                 Case 1
                                     S(1) = "总合能力"
@@ -257,12 +256,12 @@ Partial Public Class Kanyu
                             End Select
                         End If
                         'ここで初期成長率を量産品より幅広くして付与しやすくする
-                        KatiC = [r].[Next](50, 100)
+                        KatiC = r.Next(50, 100)
                         Randomize()
                         ' MeC becomes a draw between a fifth and a half of the race value, so
                         ' MeiseiN = 1000 gives 200..499. The race value itself is not used after
                         ' this.
-                        MeC = [r].[Next](MeC / 5, MeC / 2)
+                        MeC = r.Next(MeC / 5, MeC / 2)
 
                         ' Each stat is MeC plus a share of a race total divided by KatiC (50..99),
                         ' minus a draw of 1..(MeC + half the share) - 1, plus a specialty bonus.
@@ -272,34 +271,34 @@ Partial Public Class Kanyu
                         ' stats: 近接 to slots 2 and 3, 探索 to slots 3 and 4, 魔术 to slots 5 and 6.
                         Select Case S(1)
                             Case "总合能力"
-                                Appender.Add(MeC + Int(((KjC / KatiC) + (BoC / KatiC)) / 2) - [r].[Next](1, MeC + Int(((KjC / KatiC) + (BoC / KatiC)) / 2 / 2)) + Int(MeC / 5))
-                                Appender.Add(MeC + Int((((KjC / KatiC) + (TaC / KatiC)) / 2) - [r].[Next](1, MeC + Int(((KjC / KatiC) + (TaC / KatiC)) / 2 / 2))) + Int(MeC / 5))
-                                Appender.Add(MeC + TaC / KatiC - [r].[Next](1, MeC + Int(TaC / KatiC / 2)) + Int(MeC / 5))
-                                Appender.Add(MeC + MjC / KatiC - [r].[Next](1, MeC + Int(MjC / KatiC / 2)) + Int(MeC / 5))
-                                Appender.Add(MeC + Int(((MjC / KatiC) + (MajC / KatiC)) / 2) - [r].[Next](1, MeC + Int(((MjC / KatiC) + (MajC / KatiC)) / 2 / 2)) + Int(MeC / 5))
+                                Applicant.Add(MeC + Int(((KjC / KatiC) + (BoC / KatiC)) / 2) - r.Next(1, MeC + Int(((KjC / KatiC) + (BoC / KatiC)) / 2 / 2)) + Int(MeC / 5))
+                                Applicant.Add(MeC + Int((((KjC / KatiC) + (TaC / KatiC)) / 2) - r.Next(1, MeC + Int(((KjC / KatiC) + (TaC / KatiC)) / 2 / 2))) + Int(MeC / 5))
+                                Applicant.Add(MeC + TaC / KatiC - r.Next(1, MeC + Int(TaC / KatiC / 2)) + Int(MeC / 5))
+                                Applicant.Add(MeC + MjC / KatiC - r.Next(1, MeC + Int(MjC / KatiC / 2)) + Int(MeC / 5))
+                                Applicant.Add(MeC + Int(((MjC / KatiC) + (MajC / KatiC)) / 2) - r.Next(1, MeC + Int(((MjC / KatiC) + (MajC / KatiC)) / 2 / 2)) + Int(MeC / 5))
                             Case "近接能力"
-                                Appender.Add(MeC + Int(((KjC / KatiC) + (BoC / KatiC)) / 2) - [r].[Next](1, MeC + Int(((KjC / KatiC) + (BoC / KatiC)) / 2 / 2)) + Int(MeC / 2))
-                                Appender.Add(MeC + Int(((KjC / KatiC) + (TaC / KatiC)) / 2) - [r].[Next](1, MeC + Int(((KjC / KatiC) + (TaC / KatiC)) / 2 / 2)) + Int(MeC / 2))
-                                Appender.Add(MeC + TaC / KatiC - [r].[Next](1, MeC + Int(TaC / KatiC / 2)))
-                                Appender.Add(MeC + MjC / KatiC - [r].[Next](1, MeC + Int(MjC / KatiC / 2)))
-                                Appender.Add(MeC + Int(((MjC / KatiC) + (MajC / KatiC)) / 2) - [r].[Next](1, MeC + Int(((MjC / KatiC) + (MajC / KatiC)) / 2 / 2)))
+                                Applicant.Add(MeC + Int(((KjC / KatiC) + (BoC / KatiC)) / 2) - r.Next(1, MeC + Int(((KjC / KatiC) + (BoC / KatiC)) / 2 / 2)) + Int(MeC / 2))
+                                Applicant.Add(MeC + Int(((KjC / KatiC) + (TaC / KatiC)) / 2) - r.Next(1, MeC + Int(((KjC / KatiC) + (TaC / KatiC)) / 2 / 2)) + Int(MeC / 2))
+                                Applicant.Add(MeC + TaC / KatiC - r.Next(1, MeC + Int(TaC / KatiC / 2)))
+                                Applicant.Add(MeC + MjC / KatiC - r.Next(1, MeC + Int(MjC / KatiC / 2)))
+                                Applicant.Add(MeC + Int(((MjC / KatiC) + (MajC / KatiC)) / 2) - r.Next(1, MeC + Int(((MjC / KatiC) + (MajC / KatiC)) / 2 / 2)))
                             Case "探索能力"
-                                Appender.Add(MeC + Int(((KjC / KatiC) + (BoC / KatiC)) / 2) - [r].[Next](1, MeC + Int(((KjC / KatiC) + (BoC / KatiC)) / 2 / 2)))
-                                Appender.Add(MeC + Int(((KjC / KatiC) + (TaC / KatiC)) / 2) - [r].[Next](1, MeC + Int(((KjC / KatiC) + (TaC / KatiC)) / 2 / 2)) + Int(MeC / 2))
-                                Appender.Add(MeC + TaC / KatiC - [r].[Next](1, MeC + Int(TaC / KatiC / 2)) + Int(MeC / 2))
-                                Appender.Add(MeC + MjC / KatiC - [r].[Next](1, MeC + Int(MjC / KatiC / 2)))
-                                Appender.Add(MeC + Int(((MjC / KatiC) + (MajC / KatiC)) / 2) - [r].[Next](1, MeC + Int(((MjC / KatiC) + (MajC / KatiC)) / 2 / 2)))
+                                Applicant.Add(MeC + Int(((KjC / KatiC) + (BoC / KatiC)) / 2) - r.Next(1, MeC + Int(((KjC / KatiC) + (BoC / KatiC)) / 2 / 2)))
+                                Applicant.Add(MeC + Int(((KjC / KatiC) + (TaC / KatiC)) / 2) - r.Next(1, MeC + Int(((KjC / KatiC) + (TaC / KatiC)) / 2 / 2)) + Int(MeC / 2))
+                                Applicant.Add(MeC + TaC / KatiC - r.Next(1, MeC + Int(TaC / KatiC / 2)) + Int(MeC / 2))
+                                Applicant.Add(MeC + MjC / KatiC - r.Next(1, MeC + Int(MjC / KatiC / 2)))
+                                Applicant.Add(MeC + Int(((MjC / KatiC) + (MajC / KatiC)) / 2) - r.Next(1, MeC + Int(((MjC / KatiC) + (MajC / KatiC)) / 2 / 2)))
                             Case "魔术能力"
-                                Appender.Add(MeC + Int(((KjC / KatiC) + (BoC / KatiC)) / 2) - [r].[Next](1, MeC + Int(((KjC / KatiC) + (BoC / KatiC)) / 2 / 2)))
-                                Appender.Add(MeC + Int(((KjC / KatiC) + (TaC / KatiC)) / 2) - [r].[Next](1, MeC + Int(((KjC / KatiC) + (TaC / KatiC)) / 2 / 2)))
-                                Appender.Add(MeC + TaC / KatiC - [r].[Next](1, MeC + Int(TaC / KatiC / 2)))
-                                Appender.Add(MeC + MjC / KatiC - [r].[Next](1, MeC + Int(MjC / KatiC / 2)) + Int(MeC / 2))
-                                Appender.Add(MeC + Int(((MjC / KatiC) + (MajC / KatiC)) / 2) - [r].[Next](1, MeC + Int(((MjC / KatiC) + (MajC / KatiC)) / 2 / 2)) + Int(MeC / 2))
+                                Applicant.Add(MeC + Int(((KjC / KatiC) + (BoC / KatiC)) / 2) - r.Next(1, MeC + Int(((KjC / KatiC) + (BoC / KatiC)) / 2 / 2)))
+                                Applicant.Add(MeC + Int(((KjC / KatiC) + (TaC / KatiC)) / 2) - r.Next(1, MeC + Int(((KjC / KatiC) + (TaC / KatiC)) / 2 / 2)))
+                                Applicant.Add(MeC + TaC / KatiC - r.Next(1, MeC + Int(TaC / KatiC / 2)))
+                                Applicant.Add(MeC + MjC / KatiC - r.Next(1, MeC + Int(MjC / KatiC / 2)) + Int(MeC / 2))
+                                Applicant.Add(MeC + Int(((MjC / KatiC) + (MajC / KatiC)) / 2) - r.Next(1, MeC + Int(((MjC / KatiC) + (MajC / KatiC)) / 2 / 2)) + Int(MeC / 2))
                         End Select
 
                         S(2) = SinyuTan(1)
                         If S(2) = "" Then
-                            S(2) = [r].[Next](1, 4)
+                            S(2) = r.Next(1, 4)
                             Select Case S(2)
                                 Case 1
                                     S(2) = "勇者学生"
@@ -314,114 +313,113 @@ Partial Public Class Kanyu
                         ' 1.8 for a veteran. A student's label is stored as "一年生".
                         Select Case S(2)
                             Case "勇者学生"
-                                Appender.Add("一年生")
+                                Applicant.Add("一年生")
                                 ' Slots 2..6 are exactly the five stats, which holds only while
                                 ' name and race occupy slots 0 and 1.
                                 For Tyu = 2 To 6
-                                    Appender(Tyu) = Int(Appender(Tyu) / 5)
+                                    Applicant(Tyu) = Int(Applicant(Tyu) / 5)
                                 Next Tyu
-                                Appender.Add(Int(([r].[Next](MeC / 2, MeC)) / 2))
+                                Applicant.Add(Int((r.Next(MeC / 2, MeC)) / 2))
                             Case "勇者新人"
-                                Appender.Add("勇者新人")
+                                Applicant.Add("勇者新人")
                                 For Tyu = 2 To 6
-                                    Appender(Tyu) = Int(Appender(Tyu) / 3)
+                                    Applicant(Tyu) = Int(Applicant(Tyu) / 3)
                                 Next Tyu
-                                Appender.Add(Int(([r].[Next](MeC / 2, MeC)) / 2))
+                                Applicant.Add(Int((r.Next(MeC / 2, MeC)) / 2))
                             Case "勇者老将"
-                                Appender.Add("勇者老将")
+                                Applicant.Add("勇者老将")
                                 For Tyu = 2 To 6
-                                    Appender(Tyu) = Int(Appender(Tyu) / 2)
+                                    Applicant(Tyu) = Int(Applicant(Tyu) / 2)
                                 Next Tyu
-                                Appender.Add(Int(([r].[Next](MeC / 2, MeC)) / 1.8))
+                                Applicant.Add(Int((r.Next(MeC / 2, MeC)) / 1.8))
                         End Select
 
                         ' The three empty skill slots 9-11 let the code below assign by index and
                         ' leave unfilled skills blank.
-                        Appender.Add("")
-                        Appender.Add("")
-                        Appender.Add("")
+                        Applicant.Add("")
+                        Applicant.Add("")
+                        Applicant.Add("")
 
                         ' A fixed second skill from SinyuTan(4) goes to slot 10 and is never
                         ' rerolled below. It is still cleared if it equals the rolled first skill.
-                        GCap = SinyuTan(4)
-                        If GCap = "" Then
+                        If SinyuTan(4) = "" Then
                         Else
-                            Appender(10) = SinyuTan(4)
+                            Applicant(10) = SinyuTan(4)
                         End If
 
                         ' The first skill comes from the set matching the highest of slots 2, 4
                         ' and 5. Slot 2 picks the 乾坤一掷/连击/铁壁 set, slot 4 the 隐身/千里眼/开锭 set, and
                         ' anything else the magic set. Ties go to slot 2, then to slot 4; slots 3
                         ' and 6 play no part.
-                        If Appender(2) >= Appender(4) AndAlso Appender(2) >= Appender(5) Then
-                            Select Case [r].[Next](1, 4)
+                        If Applicant(2) >= Applicant(4) AndAlso Applicant(2) >= Applicant(5) Then
+                            Select Case r.Next(1, 4)
                                 Case 1
-                                    Appender(9) = "乾坤一掷"
+                                    Applicant(9) = "乾坤一掷"
                                 Case 2
-                                    Appender(9) = "连击"
+                                    Applicant(9) = "连击"
                                 Case 3
-                                    Appender(9) = "铁壁"
+                                    Applicant(9) = "铁壁"
                             End Select
                             If SinyuTan(4) = "" Then
-                                Select Case [r].[Next](1, 4)
+                                Select Case r.Next(1, 4)
                                     Case 1
-                                        Appender(10) = "乾坤一掷"
+                                        Applicant(10) = "乾坤一掷"
                                     Case 2
-                                        Appender(10) = "连击"
+                                        Applicant(10) = "连击"
                                     Case 3
-                                        Appender(10) = "铁壁"
+                                        Applicant(10) = "铁壁"
                                 End Select
                             End If
 
                             ' Slot 10 is drawn from the same three skills, so it duplicates slot 9
                             ' about a third of the time and is then cleared.
-                            If Appender(10) = Appender(9) Then
-                                Appender(10) = ""
+                            If Applicant(10) = Applicant(9) Then
+                                Applicant(10) = ""
                             End If
                         Else
-                            If Appender(4) >= Appender(2) AndAlso Appender(4) >= Appender(5) Then
-                                Select Case [r].[Next](1, 4)
+                            If Applicant(4) >= Applicant(2) AndAlso Applicant(4) >= Applicant(5) Then
+                                Select Case r.Next(1, 4)
                                     Case 1
-                                        Appender(9) = "隐身"
+                                        Applicant(9) = "隐身"
                                     Case 2
-                                        Appender(9) = "千里眼"
+                                        Applicant(9) = "千里眼"
                                     Case 3
-                                        Appender(9) = "开锭"
+                                        Applicant(9) = "开锭"
                                 End Select
                                 If SinyuTan(4) = "" Then
-                                    Select Case [r].[Next](1, 4)
+                                    Select Case r.Next(1, 4)
                                         Case 1
-                                            Appender(10) = "隐身"
+                                            Applicant(10) = "隐身"
                                         Case 2
-                                            Appender(10) = "千里眼"
+                                            Applicant(10) = "千里眼"
                                         Case 3
-                                            Appender(10) = "开锭"
+                                            Applicant(10) = "开锭"
                                     End Select
                                 End If
-                                If Appender(10) = Appender(9) Then
-                                    Appender(10) = ""
+                                If Applicant(10) = Applicant(9) Then
+                                    Applicant(10) = ""
                                 End If
                             Else
-                                Select Case [r].[Next](1, 4)
+                                Select Case r.Next(1, 4)
                                     Case 1
-                                        Appender(9) = "魔力觉醒"
+                                        Applicant(9) = "魔力觉醒"
                                     Case 2
-                                        Appender(9) = "精致咏唱"
+                                        Applicant(9) = "精致咏唱"
                                     Case 3
-                                        Appender(9) = "魔术障壁"
+                                        Applicant(9) = "魔术障壁"
                                 End Select
                                 If SinyuTan(4) = "" Then
-                                    Select Case [r].[Next](1, 4)
+                                    Select Case r.Next(1, 4)
                                         Case 1
-                                            Appender(10) = "魔力觉醒"
+                                            Applicant(10) = "魔力觉醒"
                                         Case 2
-                                            Appender(10) = "精致咏唱"
+                                            Applicant(10) = "精致咏唱"
                                         Case 3
-                                            Appender(10) = "魔术障壁"
+                                            Applicant(10) = "魔术障壁"
                                     End Select
                                 End If
-                                If Appender(10) = Appender(9) Then
-                                    Appender(10) = ""
+                                If Applicant(10) = Applicant(9) Then
+                                    Applicant(10) = ""
                                 End If
                             End If
                         End If
@@ -431,85 +429,85 @@ Partial Public Class Kanyu
                         ' Case Else. It goes to slot 10 when that slot is empty, otherwise to slot
                         ' 11. It is dropped if slot 9 or 10 already holds it, so no skill is
                         ' listed twice.
-                        Select Case [r].[Next](1, 13)
+                        Select Case r.Next(1, 13)
                             Case 1
                                 '乾坤一掷
-                                If Appender(10) = "" AndAlso Appender(9) <> "乾坤一掷" Then
-                                    Appender(10) = "乾坤一掷"
-                                ElseIf Appender(10) <> "乾坤一掷" AndAlso Appender(9) <> "乾坤一掷" Then
-                                    Appender(11) = "乾坤一掷"
+                                If Applicant(10) = "" AndAlso Applicant(9) <> "乾坤一掷" Then
+                                    Applicant(10) = "乾坤一掷"
+                                ElseIf Applicant(10) <> "乾坤一掷" AndAlso Applicant(9) <> "乾坤一掷" Then
+                                    Applicant(11) = "乾坤一掷"
                                 End If
 
                             Case 2
                                 '蓄气の次は连击だろう、NSに準じてる
-                                If Appender(10) = "" AndAlso Appender(9) <> "连击" Then
-                                    Appender(10) = "连击"
-                                ElseIf Appender(10) <> "连击" AndAlso Appender(9) <> "连击" Then
-                                    Appender(11) = "连击"
+                                If Applicant(10) = "" AndAlso Applicant(9) <> "连击" Then
+                                    Applicant(10) = "连击"
+                                ElseIf Applicant(10) <> "连击" AndAlso Applicant(9) <> "连击" Then
+                                    Applicant(11) = "连击"
                                 End If
                             Case 3
-                                If Appender(10) = "" AndAlso Appender(9) <> "铁壁" Then
-                                    Appender(10) = "铁壁"
-                                ElseIf Appender(10) <> "铁壁" AndAlso Appender(9) <> "铁壁" Then
-                                    Appender(11) = "铁壁"
+                                If Applicant(10) = "" AndAlso Applicant(9) <> "铁壁" Then
+                                    Applicant(10) = "铁壁"
+                                ElseIf Applicant(10) <> "铁壁" AndAlso Applicant(9) <> "铁壁" Then
+                                    Applicant(11) = "铁壁"
                                 End If
                             Case 4
-                                If Appender(10) = "" AndAlso Appender(9) <> "一闪" Then
-                                    Appender(10) = "一闪"
-                                ElseIf Appender(10) <> "一闪" AndAlso Appender(9) <> "一闪" Then
-                                    Appender(11) = "一闪"
+                                If Applicant(10) = "" AndAlso Applicant(9) <> "一闪" Then
+                                    Applicant(10) = "一闪"
+                                ElseIf Applicant(10) <> "一闪" AndAlso Applicant(9) <> "一闪" Then
+                                    Applicant(11) = "一闪"
                                 End If
                             Case 5
                                 '隠れている間、浮遊に戻る=あるかどうか判らない=イライラ
                                 '必要回避（必中の敵に無効）を活用すると、特にカラ等、物騒なモノを相手にする時
                                 '驚異的な耐久力を魅せるので、まぁ採用
-                                If Appender(10) = "" AndAlso Appender(9) <> "隐身" Then
-                                    Appender(10) = "隐身"
-                                ElseIf Appender(10) <> "隐身" AndAlso Appender(9) <> "隐身" Then
-                                    Appender(11) = "隐身"
+                                If Applicant(10) = "" AndAlso Applicant(9) <> "隐身" Then
+                                    Applicant(10) = "隐身"
+                                ElseIf Applicant(10) <> "隐身" AndAlso Applicant(9) <> "隐身" Then
+                                    Applicant(11) = "隐身"
                                 End If
 
                             Case 6
-                                If Appender(10) = "" AndAlso Appender(9) <> "千里眼" Then
-                                    Appender(10) = "千里眼"
-                                ElseIf Appender(10) <> "千里眼" AndAlso Appender(9) <> "千里眼" Then
-                                    Appender(11) = "千里眼"
+                                If Applicant(10) = "" AndAlso Applicant(9) <> "千里眼" Then
+                                    Applicant(10) = "千里眼"
+                                ElseIf Applicant(10) <> "千里眼" AndAlso Applicant(9) <> "千里眼" Then
+                                    Applicant(11) = "千里眼"
                                 End If
                             Case 7
-                                If Appender(10) = "" AndAlso Appender(9) <> "开锭" Then
-                                    Appender(10) = "开锭"
-                                ElseIf Appender(10) <> "开锭" AndAlso Appender(9) <> "开锭" Then
-                                    Appender(11) = "开锭"
+                                If Applicant(10) = "" AndAlso Applicant(9) <> "开锭" Then
+                                    Applicant(10) = "开锭"
+                                ElseIf Applicant(10) <> "开锭" AndAlso Applicant(9) <> "开锭" Then
+                                    Applicant(11) = "开锭"
                                 End If
                             Case 8
-                                If Appender(10) = "" AndAlso Appender(9) <> "魔力觉醒" Then
-                                    Appender(10) = "魔力觉醒"
-                                ElseIf Appender(10) <> "魔力觉醒" AndAlso Appender(9) <> "魔力觉醒" Then
-                                    Appender(11) = "魔力觉醒"
+                                If Applicant(10) = "" AndAlso Applicant(9) <> "魔力觉醒" Then
+                                    Applicant(10) = "魔力觉醒"
+                                ElseIf Applicant(10) <> "魔力觉醒" AndAlso Applicant(9) <> "魔力觉醒" Then
+                                    Applicant(11) = "魔力觉醒"
                                 End If
                             Case 9
-                                If Appender(10) = "" AndAlso Appender(9) <> "精致咏唱" Then
-                                    Appender(10) = "精致咏唱"
-                                ElseIf Appender(10) <> "精致咏唱" AndAlso Appender(9) <> "精致咏唱" Then
-                                    Appender(11) = "精致咏唱"
+                                If Applicant(10) = "" AndAlso Applicant(9) <> "精致咏唱" Then
+                                    Applicant(10) = "精致咏唱"
+                                ElseIf Applicant(10) <> "精致咏唱" AndAlso Applicant(9) <> "精致咏唱" Then
+                                    Applicant(11) = "精致咏唱"
                                 End If
                             Case 10
-                                If Appender(10) = "" AndAlso Appender(9) <> "魔术障壁" Then
-                                    Appender(10) = "魔术障壁"
-                                ElseIf Appender(10) <> "魔术障壁" AndAlso Appender(9) <> "魔术障壁" Then
-                                    Appender(11) = "魔术障壁"
+                                If Applicant(10) = "" AndAlso Applicant(9) <> "魔术障壁" Then
+                                    Applicant(10) = "魔术障壁"
+                                ElseIf Applicant(10) <> "魔术障壁" AndAlso Applicant(9) <> "魔术障壁" Then
+                                    Applicant(11) = "魔术障壁"
                                 End If
                             Case 11
-                                If Appender(10) = "" AndAlso Appender(9) <> "勇者的本能" Then
-                                    Appender(10) = "勇者的本能"
-                                ElseIf Appender(10) <> "勇者的本能" AndAlso Appender(9) <> "勇者的本能" Then
-                                    Appender(11) = "勇者的本能"
+                                If Applicant(10) = "" AndAlso Applicant(9) <> "勇者的本能" Then
+                                    Applicant(10) = "勇者的本能"
+                                ElseIf Applicant(10) <> "勇者的本能" AndAlso Applicant(9) <> "勇者的本能" Then
+                                    Applicant(11) = "勇者的本能"
                                 End If
                             Case Else
-                                If Appender(10) = "" AndAlso Appender(9) <> "医療知識" Then
-                                    Appender(10) = "医療知識"
-                                ElseIf Appender(10) <> "医療知識" AndAlso Appender(9) <> "医療知識" Then
-                                    Appender(11) = "医療知識"
+                                If Applicant(10) = "" AndAlso Applicant(9) <> "医療知識" Then
+                                    Applicant(10) = "医療知識"
+                                ElseIf Applicant(10) <> "医療知識" AndAlso Applicant(9) <> "医療知識" Then
+                                    Applicant(11) = "医療知識"
                                 End If
                         End Select
 
@@ -519,8 +517,8 @@ Partial Public Class Kanyu
                         For NS = 2 To 8
                             If NS = 7 Then
                             Else
-                                If Appender(NS) < 300 Then Appender(NS) = [r].[Next](150, 250)
-                                LCC.Add(Appender(NS))
+                                If Applicant(NS) < 300 Then Applicant(NS) = r.Next(150, 250)
+                                LCC.Add(Applicant(NS))
                             End If
                         Next NS
 
@@ -532,30 +530,30 @@ Partial Public Class Kanyu
                         For Ylew = 2 To 8
                             If Ylew = 7 Then
                             Else
-                                Glist.Add(Appender(Ylew))
+                                Glist.Add(Applicant(Ylew))
                                 Tyu += 1
                             End If
                         Next
                         ' Columns are the name, rank label, race, the six values, then the three
                         ' skills. The duplicate-name check above reads the name through
                         ' SubItems(0).
-                        Clist.Items.Add(Appender(0))
-                        Clist.Items(Ind).SubItems.Add(Appender(7))
-                        Clist.Items(Ind).SubItems.Add(Appender(1))
+                        Clist.Items.Add(Applicant(0))
+                        Clist.Items(Ind).SubItems.Add(Applicant(7))
+                        Clist.Items(Ind).SubItems.Add(Applicant(1))
                         Clist.Items(Ind).SubItems.Add(Glist(0))
                         Clist.Items(Ind).SubItems.Add(Glist(1))
                         Clist.Items(Ind).SubItems.Add(Glist(2))
                         Clist.Items(Ind).SubItems.Add(Glist(3))
                         Clist.Items(Ind).SubItems.Add(Glist(4))
                         Clist.Items(Ind).SubItems.Add(Glist(5))
-                        Clist.Items(Ind).SubItems.Add(Appender(9))
-                        Clist.Items(Ind).SubItems.Add(Appender(10))
-                        Clist.Items(Ind).SubItems.Add(Appender(11))
+                        Clist.Items(Ind).SubItems.Add(Applicant(9))
+                        Clist.Items(Ind).SubItems.Add(Applicant(10))
+                        Clist.Items(Ind).SubItems.Add(Applicant(11))
                         ' Clearing here makes the next applicant's fields start again at slot 0.
-                        Appender.Clear()
+                        Applicant.Clear()
                         Ind += 1
                     End If
-                Next Wol
+                Next Attempt
             End If
 
             ' These follow-up calls run on every show, whether or not a batch was generated.
