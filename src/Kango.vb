@@ -203,7 +203,7 @@ Public Class Kango
 
     Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim tempText As String
-        Dim oneFldForm As Form
+        Dim OwnedForm As Form
         tempText = FolderName
         Dim Buf As String = New String(" "c, 255)
         tempText = tempText + BGMName
@@ -213,8 +213,8 @@ Public Class Kango
         ' The MCI device is closed before the owned forms and Title are closed.
         mciSendString("close MySound", "", 0, 0)
 
-        For Each oneFldForm In Me.OwnedForms
-            oneFldForm.Close()
+        For Each OwnedForm In Me.OwnedForms
+            OwnedForm.Close()
         Next
         Title.Close()
     End Sub

@@ -117,24 +117,24 @@ Partial Public Class Kanyu
                     Case "一年生"
                         help.Text &= "为了今后成为真正的勇者培育吧"
                     Case "受入留学"
-                        Dim YukoKorea As Integer
+                        Dim YukoKuni As Integer
                         Select Case Clist.SelectedItems(0).SubItems(2).Text
                             Case "人间"
-                                YukoKorea = YukoN
+                                YukoKuni = YukoN
                             Case "妖精"
-                                YukoKorea = YukoY
+                                YukoKuni = YukoY
                             Case "龙人"
-                                YukoKorea = YukoR
+                                YukoKuni = YukoR
                             Case "神龙"
-                                YukoKorea = YukoS
+                                YukoKuni = YukoS
                             Case "魔人"
-                                YukoKorea = YukoM
+                                YukoKuni = YukoM
                         End Select
                         ' Funding grows with elapsed months and the race factor. For example, Nen
-                        ' 2, Tuki 3 and YukoKorea 1 give (24 + 3) * 5 * 2 / 2 = 135. A race not
-                        ' listed above leaves YukoKorea at 0.
-                        Dim YukoAdr As Integer = Int((Val(MainForm.Nen.Text) * 12 + Val(MainForm.Tuki.Text)) * 5 * (YukoKorea + 1) / 2)
-                        help.Text &= "让这勇者接收留学，每个月能有" & Str(YukoAdr) & "左右的资金提供"
+                        ' 2, Tuki 3 and YukoKuni 1 give (24 + 3) * 5 * 2 / 2 = 135. A race not
+                        ' listed above leaves YukoKuni at 0.
+                        Dim Teikyo As Integer = Int((Val(MainForm.Nen.Text) * 12 + Val(MainForm.Tuki.Text)) * 5 * (YukoKuni + 1) / 2)
+                        help.Text &= "让这勇者接收留学，每个月能有" & Str(Teikyo) & "左右的资金提供"
                     Case "勇者新人"
                         help.Text &= "还很年轻，所以期待将来吧"
                     Case "勇者老将"
@@ -200,10 +200,10 @@ Partial Public Class Kanyu
         sCommand = "close MySound"
         result = mciSendString(sCommand, "", 0, 0)
 
-        Dim drform As Form
+        Dim OwnedForm As Form
         ' Owned forms are closed first, then Title.
-        For Each drform In Me.OwnedForms
-            drform.Close()
+        For Each OwnedForm In Me.OwnedForms
+            OwnedForm.Close()
         Next
 
         Title.Close()

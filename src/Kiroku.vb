@@ -43,7 +43,7 @@ Public Class Kiroku
     Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         'すべてのウィンドウを閉じる
         Dim tMidiName As String
-        Dim Song As Form
+        Dim OwnedForm As Form
         Dim tMidiPath As String = FolderName
         tMidiName = Space(255)
         tMidiPath &= BGMName
@@ -52,8 +52,8 @@ Public Class Kiroku
         tMidiMode = Replace(tMidiName, Chr(0), "")
         ' The MCI device is closed before the owned forms and Title are closed.
         mciSendString("close MySound", "", 0, 0)
-        For Each Song In Me.OwnedForms
-            Song.Close()
+        For Each OwnedForm In Me.OwnedForms
+            OwnedForm.Close()
         Next
         '終了したら、すべてアプリケーションを終了する
         Title.Close()

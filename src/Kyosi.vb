@@ -332,11 +332,11 @@ Handles Sogo1.MouseLeave, Sogo2.MouseLeave, KinriK.MouseLeave, KinjiK.MouseLeave
         ' window.
         mciSendString(Command, "", 0, 0)
 
-        Dim DirtyForm As Form
+        Dim OwnedForm As Form
 
         '全てのフォームを閉じる
-        For Each DirtyForm In Me.OwnedForms
-            DirtyForm.Close()
+        For Each OwnedForm In Me.OwnedForms
+            OwnedForm.Close()
         Next
 
         'なぜか閉じてくれないタイトル
@@ -447,8 +447,7 @@ Handles Sogo1.MouseLeave, Sogo2.MouseLeave, KinriK.MouseLeave, KinjiK.MouseLeave
             ' Two or more rows go through KSelect; exactly one row is taken directly; an empty
             ' list leaves the slot empty.
             If Clist.Items.Count - 1 > 0 Then
-                Dim Tarninm As String = (KSelect(1))
-                Sogo1.Text = Tarninm
+                Sogo1.Text = KSelect(1)
             ElseIf Clist.Items.Count - 1 = 0 Then
                 Sogo1.Text = Clist.Items.Item(0).Text
                 Clist.Items.RemoveAt(0)
@@ -457,8 +456,7 @@ Handles Sogo1.MouseLeave, Sogo2.MouseLeave, KinriK.MouseLeave, KinjiK.MouseLeave
 
         If Sogo2.Text = "" Then
             If Clist.Items.Count - 1 > 0 Then
-                Dim Tarninm As String = (KSelect(1))
-                Sogo2.Text = Tarninm
+                Sogo2.Text = KSelect(1)
             ElseIf Clist.Items.Count - 1 = 0 Then
                 Sogo2.Text = Clist.Items.Item(0).Text
                 Clist.Items.RemoveAt(0)
@@ -469,8 +467,7 @@ Handles Sogo1.MouseLeave, Sogo2.MouseLeave, KinriK.MouseLeave, KinjiK.MouseLeave
     Private Sub Ykinkan()
         If KinriK.Text = "" Then
             If Clist.Items.Count - 1 > 0 Then
-                Dim Tarninm As String = (KSelect(2))
-                KinriK.Text = Tarninm
+                KinriK.Text = KSelect(2)
             ElseIf Clist.Items.Count - 1 = 0 Then
                 KinriK.Text = Clist.Items.Item(0).Text
                 Clist.Items.RemoveAt(0)
@@ -479,8 +476,7 @@ Handles Sogo1.MouseLeave, Sogo2.MouseLeave, KinriK.MouseLeave, KinjiK.MouseLeave
 
         If KinjiK.Text = "" Then
             If Clist.Items.Count - 1 > 0 Then
-                Dim Tarninm As String = (KSelect(2))
-                KinjiK.Text = Tarninm
+                KinjiK.Text = KSelect(2)
             ElseIf Clist.Items.Count - 1 = 0 Then
                 KinjiK.Text = Clist.Items.Item(0).Text
                 Clist.Items.RemoveAt(0)
@@ -491,8 +487,7 @@ Handles Sogo1.MouseLeave, Sogo2.MouseLeave, KinriK.MouseLeave, KinjiK.MouseLeave
     Private Sub Ymakan()
         If MariK.Text = "" Then
             If Clist.Items.Count - 1 > 0 Then
-                Dim Tarninm As String = (KSelect(3))
-                MariK.Text = Tarninm
+                MariK.Text = KSelect(3)
             ElseIf Clist.Items.Count - 1 = 0 Then
                 MariK.Text = Clist.Items.Item(0).Text
                 Clist.Items.RemoveAt(0)
@@ -501,8 +496,7 @@ Handles Sogo1.MouseLeave, Sogo2.MouseLeave, KinriK.MouseLeave, KinjiK.MouseLeave
 
         If MajiK.Text = "" Then
             If Clist.Items.Count - 1 > 0 Then
-                Dim Tarninm As String = (KSelect(3))
-                MajiK.Text = Tarninm
+                MajiK.Text = KSelect(3)
             ElseIf Clist.Items.Count - 1 = 0 Then
                 MajiK.Text = Clist.Items.Item(0).Text
                 Clist.Items.RemoveAt(0)
@@ -513,8 +507,7 @@ Handles Sogo1.MouseLeave, Sogo2.MouseLeave, KinriK.MouseLeave, KinjiK.MouseLeave
     Private Sub Ytankan()
         If TanK.Text = "" Then
             If Clist.Items.Count - 1 > 0 Then
-                Dim Tarninm As String = (KSelect(4))
-                TanK.Text = Tarninm
+                TanK.Text = KSelect(4)
             ElseIf Clist.Items.Count - 1 = 0 Then
                 TanK.Text = Clist.Items.Item(0).Text
                 Clist.Items.RemoveAt(0)
