@@ -97,7 +97,7 @@ Public Class Kyosi
     Private Sub Ryosyo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Ryosyo.Click
         My.Computer.Audio.Play(FolderName & "cursor33.wav")
 
-        Dim Select_class As Integer = 0
+        Dim HeroNo As Integer = 0
         Dim Select_name As String
         Dim Syainn As Boolean = False
 
@@ -120,22 +120,22 @@ Public Class Kyosi
             End Select
 
             If Not Select_name = "" Then
-                Select_class = 0
+                HeroNo = 0
                 ' Every non-empty slot label must hold a name that exists in CData, because this
                 ' search has no end other than a match.
                 Do
-                    If CData(Select_class).Name = Select_name Then
+                    If CData(HeroNo).Name = Select_name Then
                         Syainn = True
                     Else
-                        Select_class = Select_class + 1
+                        HeroNo = HeroNo + 1
                     End If
                 Loop Until Syainn
 
                 ' KyosiN value 0 means an empty slot and is skipped when the screen is shown
                 ' again.
-                KyosiN(Ken) = Select_class
+                KyosiN(Ken) = HeroNo
                 ' Marking the hero as 教师 keeps them out of the candidate list from then on.
-                CData(Select_class).States = "教师"
+                CData(HeroNo).States = "教师"
             Else
                 KyosiN(Ken) = 0
             End If
@@ -179,7 +179,6 @@ Handles Ryosyo.MouseLeave, Kaisan.MouseLeave, Jidohen.MouseLeave
     'リスト項目を選ぶと違う色で光らせる
     Private Sub Clist_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Clist.SelectedIndexChanged
         Dim HeziAri As Boolean = False
-        Dim Select_class As Integer = 0
 
         ' SelectedIndexChanged also fires when a row is deselected; slots turn gray only while a
         ' row is selected.
@@ -202,7 +201,7 @@ Handles Sogo1.Click, Sogo2.Click, KinriK.Click, KinjiK.Click, MariK.Click, MajiK
         ' the end.
         Sorter.Dispose()
 
-        Dim Select_class As Integer = 0
+        Dim HeroNo As Integer = 0
         Dim Syainn As Boolean = False
 
         ' Gray on a slot means a list row is selected or the mouse is over a filled slot. With a
@@ -217,18 +216,18 @@ Handles Sogo1.Click, Sogo2.Click, KinriK.Click, KinjiK.Click, MariK.Click, MajiK
                 My.Computer.Audio.Play(FolderName & "cursor33.wav")
 
                 Do
-                    If CData(Select_class).Name = Btn.Text Then
+                    If CData(HeroNo).Name = Btn.Text Then
                         Syainn = True
                     Else
-                        Select_class = Select_class + 1
+                        HeroNo = HeroNo + 1
                     End If
                 Loop Until Syainn
 
-                CData(Select_class).States = "待机中"
+                CData(HeroNo).States = "待机中"
                 ' A hero is put back in the list only when they pass the current SaiC filter, the
                 ' same rule used to build the list.
-                If (SaiC.Checked AndAlso CData(Select_class).Sainou = 0) OrElse Not SaiC.Checked Then
-                    PH.ParaH(Clist, Select_class, 0)
+                If (SaiC.Checked AndAlso CData(HeroNo).Sainou = 0) OrElse Not SaiC.Checked Then
+                    PH.ParaH(Clist, HeroNo, 0)
                 End If
 
                 ' The index is read again here rather than kept from before, because the row added
@@ -242,16 +241,16 @@ Handles Sogo1.Click, Sogo2.Click, KinriK.Click, KinjiK.Click, MariK.Click, MajiK
             If Not Btn.Text = "" Then
                 My.Computer.Audio.Play(FolderName & "cursor33.wav")
                 Do
-                    If CData(Select_class).Name = Btn.Text Then
+                    If CData(HeroNo).Name = Btn.Text Then
                         Syainn = True
                     Else
-                        Select_class = Select_class + 1
+                        HeroNo = HeroNo + 1
                     End If
                 Loop Until Syainn
 
-                CData(Select_class).States = "待机中"
-                If (SaiC.Checked AndAlso CData(Select_class).Sainou = 0) OrElse Not SaiC.Checked Then
-                    PH.ParaH(Clist, Select_class, 0)
+                CData(HeroNo).States = "待机中"
+                If (SaiC.Checked AndAlso CData(HeroNo).Sainou = 0) OrElse Not SaiC.Checked Then
+                    PH.ParaH(Clist, HeroNo, 0)
                 End If
 
                 Btn.Text = ""
@@ -521,25 +520,24 @@ Handles Sogo1.MouseLeave, Sogo2.MouseLeave, KinriK.MouseLeave, KinjiK.MouseLeave
     ''' row, since row 0 seeds the best score.
     ''' </summary>
     Function KSelect(ByVal Hantei As Integer)
-        Dim Select_class As Integer = 0
         Dim Select_max As Long = 0
-        Dim Sample As Long = 0
+        Dim Score As Long = 0
         Dim Kekka As Integer
-        Dim Gheziai As New NameGet
+        Dim Lookup As New NameGet
 
         'デフォ値
-        Dim One As New List(Of Long)
-        Dim Four As New List(Of Long)
+        Dim FirstStats As New List(Of Long)
+        Dim Stats As New List(Of Long)
 
         'リスト最初の勇者イン
         Dim Id As Integer
 
-        Id = Gheziai.GetID(Clist.Items.Item(0).SubItems(0).Text)
-        One.Add(CData(Id).Kin)
-        One.Add(CData(Id).Syun)
-        One.Add(CData(Id).Syuu)
-        One.Add(CData(Id).Ma)
-        One.Add(CData(Id).Eisyo)
+        Id = Lookup.GetID(Clist.Items.Item(0).SubItems(0).Text)
+        FirstStats.Add(CData(Id).Kin)
+        FirstStats.Add(CData(Id).Syun)
+        FirstStats.Add(CData(Id).Syuu)
+        FirstStats.Add(CData(Id).Ma)
+        FirstStats.Add(CData(Id).Eisyo)
 
         Kekka = 0
 
@@ -550,99 +548,99 @@ Handles Sogo1.MouseLeave, Sogo2.MouseLeave, KinriK.MouseLeave, KinjiK.MouseLeave
             Case 1
                 ' Overall score is the plain sum of Kin, Syun, Syuu, Ma and Eisyo.
                 For Count = 0 To 4
-                    Select_max = Select_max + One(Count)
+                    Select_max = Select_max + FirstStats(Count)
                 Next
 
                 For Count = 1 To Clist.Items.Count - 1
-                    Sample = 0
-                    Id = Gheziai.GetID(Clist.Items.Item(Count).SubItems(0).Text)
-                    Four.Clear()
-                    Four.Add(CData(Id).Kin)
-                    Four.Add(CData(Id).Syun)
-                    Four.Add(CData(Id).Syuu)
-                    Four.Add(CData(Id).Ma)
-                    Four.Add(CData(Id).Eisyo)
+                    Score = 0
+                    Id = Lookup.GetID(Clist.Items.Item(Count).SubItems(0).Text)
+                    Stats.Clear()
+                    Stats.Add(CData(Id).Kin)
+                    Stats.Add(CData(Id).Syun)
+                    Stats.Add(CData(Id).Syuu)
+                    Stats.Add(CData(Id).Ma)
+                    Stats.Add(CData(Id).Eisyo)
 
                     For Ken As Integer = 0 To 4
-                        Sample = Sample + Four(Ken)
+                        Score = Score + Stats(Ken)
                     Next
 
                     ' The <= lets a later row with an equal score replace the current best, so
                     ' ties go to the last such row in list order.
-                    If Select_max <= Sample Then
-                        Select_max = Sample
+                    If Select_max <= Score Then
+                        Select_max = Score
                         Kekka = Count
                     End If
                 Next Count
 
-                Dim Tarngets As String = Clist.Items.Item(Kekka).SubItems(0).Text
+                Dim Chosen As String = Clist.Items.Item(Kekka).SubItems(0).Text
                 Clist.Items.RemoveAt(Kekka)
-                Return Tarngets
+                Return Chosen
 
                 '近接
             Case 2
                 ' Melee score is Kin plus half of Syun, rounded down by Int; Kin 30 and Syun 15
                 ' give 30 + 7 = 37.
-                Select_max = One(0) + Int(One(1) / 2)  '近接ワースト
+                Select_max = FirstStats(0) + Int(FirstStats(1) / 2)  '近接ワースト
                 For Count = 1 To Clist.Items.Count - 1
-                    Id = Gheziai.GetID(Clist.Items.Item(Count).SubItems(0).Text)
-                    Four.Clear()
-                    Four.Add(CData(Id).Kin)
-                    Four.Add(CData(Id).Syun)
-                    Sample = Four(0) + Int(Four(1) / 2) '近接ワースト
+                    Id = Lookup.GetID(Clist.Items.Item(Count).SubItems(0).Text)
+                    Stats.Clear()
+                    Stats.Add(CData(Id).Kin)
+                    Stats.Add(CData(Id).Syun)
+                    Score = Stats(0) + Int(Stats(1) / 2) '近接ワースト
 
-                    If Select_max <= Sample Then
-                        Select_max = Sample
+                    If Select_max <= Score Then
+                        Select_max = Score
                         Kekka = Count
                     End If
                 Next Count
 
-                Dim Tarngets As String = Clist.Items.Item(Kekka).SubItems(0).Text
+                Dim Chosen As String = Clist.Items.Item(Kekka).SubItems(0).Text
                 Clist.Items.RemoveAt(Kekka)
-                Return Tarngets
+                Return Chosen
 
                 '魔術
             Case 3
                 ' Magic score is Ma plus Eisyo with no weighting.
-                Select_max = One(3) + One(4)  '魔術
+                Select_max = FirstStats(3) + FirstStats(4)  '魔術
                 For Count = 1 To Clist.Items.Count - 1
-                    Id = Gheziai.GetID(Clist.Items.Item(Count).SubItems(0).Text)
-                    Four.Clear()
-                    Four.Add(CData(Id).Ma)
-                    Four.Add(CData(Id).Eisyo)
-                    Sample = Four(0) + Four(1)
+                    Id = Lookup.GetID(Clist.Items.Item(Count).SubItems(0).Text)
+                    Stats.Clear()
+                    Stats.Add(CData(Id).Ma)
+                    Stats.Add(CData(Id).Eisyo)
+                    Score = Stats(0) + Stats(1)
 
-                    If Select_max <= Sample Then
-                        Select_max = Sample
+                    If Select_max <= Score Then
+                        Select_max = Score
                         Kekka = Count
                     End If
                 Next Count
 
-                Dim Tarngets As String = Clist.Items.Item(Kekka).SubItems(0).Text
+                Dim Chosen As String = Clist.Items.Item(Kekka).SubItems(0).Text
                 Clist.Items.RemoveAt(Kekka)
-                Return Tarngets
+                Return Chosen
 
                 '探検
             Case Else
                 ' Exploration score is Syuu plus half of Syun, rounded down; Syuu 20 and Syun 9
                 ' give 20 + 4 = 24.
-                Select_max = One(2) + Int(One(1) / 2)  '探検
+                Select_max = FirstStats(2) + Int(FirstStats(1) / 2)  '探検
                 For Count = 1 To Clist.Items.Count - 1
-                    Id = Gheziai.GetID(Clist.Items.Item(Count).SubItems(0).Text)
-                    Four.Clear()
-                    Four.Add(CData(Id).Syuu)
-                    Four.Add(CData(Id).Syun)
-                    Sample = Four(0) + Int(Four(1) / 2)
+                    Id = Lookup.GetID(Clist.Items.Item(Count).SubItems(0).Text)
+                    Stats.Clear()
+                    Stats.Add(CData(Id).Syuu)
+                    Stats.Add(CData(Id).Syun)
+                    Score = Stats(0) + Int(Stats(1) / 2)
 
-                    If Select_max <= Sample Then
-                        Select_max = Sample
+                    If Select_max <= Score Then
+                        Select_max = Score
                         Kekka = Count
                     End If
                 Next Count
 
-                Dim Tarngets As String = Clist.Items.Item(Kekka).SubItems(0).Text
+                Dim Chosen As String = Clist.Items.Item(Kekka).SubItems(0).Text
                 Clist.Items.RemoveAt(Kekka)
-                Return Tarngets
+                Return Chosen
         End Select
     End Function
 
