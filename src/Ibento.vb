@@ -51,7 +51,7 @@ Public Class Ibento
         MainForm.Ryugakutyu.Text = 0
         MainForm.Ukeire.Text = 0
 
-        '#11最大人数を超過した余剰の人の対応　
+        '最大人数を超過した余剰の人の対応　
         For i = 1 To SyukuLV * 20
             If CData(i).Name <> "" Then
                 MainForm.Waku.Text = Val(MainForm.Waku.Text) + 1
