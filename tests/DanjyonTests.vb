@@ -121,6 +121,13 @@ Public Class DanjyonTests
                    Click(F.Ibento.Ryosyo)
                    Assert.True(F.MainForm.Visible OrElse F.Kanyu.Visible)
                    Assert.Equal("2", F.MainForm.Tuki.Text)
+                   ' The next 日程进行 saves first, each party's log into its own autodat file.
+                   F.danjyon.Bu4helpS.Text = "party four's log"
+                   F.danjyon.Bu5helpS.Text = "party five's log"
+                   Click(F.MainForm.Sinkou)
+                   Assert.Equal("party four's log", IO.File.ReadAllText(IO.Path.Combine(DataDir, "autodat4.txt")))
+                   Assert.Equal("party five's log", IO.File.ReadAllText(IO.Path.Combine(DataDir, "autodat5.txt")))
+                   IO.Directory.Delete(DataDir, True)
                End Sub)
     End Sub
 End Class
